@@ -329,7 +329,7 @@ Partial Public Class Form1
         ' Speed commands take the value directly after the letter, without ";". After an accepted
         ' write the strobe is re-read and doubled as in menuSystem_Click.
         If SendCommand(ChrW(27) & "j" & cmbPrintSpeed.Text & Chr(13), cmbPrintSpeed) = "" Then
-            sStrobe = SendCommand(ChrW(27) & "y927" & Chr(13), labStrobe)
+            sStrobe = SendCommand(ChrW(27) & "y928" & Chr(13), labStrobe)
             labStrobe.Text = sStrobe * 2
             Speichern()
         End If
