@@ -813,7 +813,6 @@ Partial Public Class Form1
         Me.Panel1.Controls.Add(Me.txtConInfo)
         Me.Panel1.Controls.Add(Me.labVersionsCheckFW)
         Me.Panel1.Controls.Add(Me.labVersionsCheckSC)
-        Me.Panel1.Controls.Add(Me.cmdRefresh)
         Me.Panel1.Controls.Add(Me.cmdReset)
         Me.Panel1.Location = New System.Drawing.Point(10, 130)
         Me.Panel1.Name = "Panel1"
@@ -852,9 +851,8 @@ Partial Public Class Form1
         '
         'cmdRefresh
         '
-        Me.cmdRefresh.Location = New System.Drawing.Point(120, 110)
+        Me.cmdRefresh.Location = New System.Drawing.Point(620, 512)
         Me.cmdRefresh.Name = "cmdRefresh"
-        Me.cmdRefresh.Size = New System.Drawing.Size(110, 25)
         Me.cmdRefresh.Text = "Refresh"
         '
         'cmdReset
@@ -2421,7 +2419,7 @@ Partial Public Class Form1
         '
         Me.labMessage.Location = New System.Drawing.Point(231, 516)
         Me.labMessage.Name = "labMessage"
-        Me.labMessage.Size = New System.Drawing.Size(460, 20)
+        Me.labMessage.Size = New System.Drawing.Size(380, 20)
         '
         'cmdExit
         '
@@ -2440,6 +2438,7 @@ Partial Public Class Form1
         Me.Controls.Add(Me.panTest)
         Me.Controls.Add(Me.panSystem)
         Me.Controls.Add(Me.labMessage)
+        Me.Controls.Add(Me.cmdRefresh)
         Me.Controls.Add(Me.cmdExit)
         Me.Controls.Add(Me.MenuStrip1)
         Me.Controls.Add(Me.MenuStrip2)

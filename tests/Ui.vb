@@ -65,8 +65,10 @@ Module Ui
         Return texts
     End Function
 
-    ''' <summary>The commands that the printer's stand-in has received so far.</summary>
+    ''' <summary>The commands that the printer's stand-in has received.</summary>
     Function PrinterLog() As String
+        ' Commands that get no answer may still be on their way.
+        Threading.Thread.Sleep(300)
         Return File.ReadAllText(Path.Combine(State, "printer.log"))
     End Function
 
