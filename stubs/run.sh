@@ -9,7 +9,8 @@ export SLIDE_STATE=${SLIDE_STATE:-/tmp/slidecontrol}
 export SLIDE_STUBS="$here"
 rm -rf "$SLIDE_STATE" && mkdir -p "$SLIDE_STATE"
 pids=()
-trap 'kill "${pids[@]}" 2>/dev/null || true' EXIT
+# The tests may stop the update server and start it anew: its process is the one in ftp.pid.
+trap 'kill "${pids[@]}" $(cat "$SLIDE_STATE/ftp.pid" 2>/dev/null) 2>/dev/null || true' EXIT
 
 # The update server's host names point at this machine.
 grep -q " updates.example" /etc/hosts ||
@@ -37,7 +38,7 @@ mono "$here/printer/bin/Debug/net48/PrinterStub.exe" /dev/ttyUSB1 --log "$SLIDE_
 cp -r "$here/updates" "$SLIDE_STATE/ftp"
 mkdir -p "$SLIDE_STATE/ftp/winControl/SlideControl/Upload"
 /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p 21 -u FTP_USER -P FTP_PASSWORD -d "$SLIDE_STATE/ftp" -w \
-  >"$SLIDE_STATE/ftp.log" 2>&1 & pids+=($!)
+  >"$SLIDE_STATE/ftp.log" 2>&1 &
 echo $! > "$SLIDE_STATE/ftp.pid"
 sleep 1
 

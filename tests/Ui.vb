@@ -52,7 +52,11 @@ Module Ui
                     If f.Modal Then
                         Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                         texts.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
-                        f.DialogResult = result
+                        If result = DialogResult.OK AndAlso f.AcceptButton IsNot Nothing Then
+                            f.AcceptButton.PerformClick()
+                        Else
+                            f.DialogResult = result
+                        End If
                     End If
                 Next
             End Sub
@@ -81,6 +85,20 @@ Module Ui
     ''' <summary>Presses (OnMouseDown) or releases (OnMouseUp) a button as the mouse does.</summary>
     Sub Mouse(ByVal button As Control, ByVal handler As String)
         GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(button, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+    End Sub
+
+    ''' <summary>Runs the action while the update server is down, then starts it again as stubs/run.sh does.</summary>
+    Sub WithServerDown(ByVal action As Action)
+        Dim pidFile = Path.Combine(State, "ftp.pid")
+        Process.GetProcessById(CInt(File.ReadAllText(pidFile))).Kill()
+        Threading.Thread.Sleep(500)
+        Try
+            action()
+        Finally
+            Dim server = Process.Start("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p 21 -u FTP_USER -P FTP_PASSWORD -w -d " & Path.Combine(State, "ftp"))
+            File.WriteAllText(pidFile, CStr(server.Id))
+            Threading.Thread.Sleep(1000)
+        End Try
     End Sub
 
 End Module
