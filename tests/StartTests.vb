@@ -29,6 +29,15 @@ Public Class StartTests
             settings.dynComPort = ""
             settings.dynBaudrate = "19200"
         End Try
+        ' A setting that was only read at its default is saved with its value.
+        Dim saved = Function() Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories).Where(Function(f) f.Contains("SlideControl.Tests"))
+        For Each file In saved()
+            IO.File.Delete(file)
+        Next
+        Dim unchanged As New SlideControl.My.MySettings
+        Assert.Equal("19200", unchanged.dynBaudrate)
+        unchanged.Save()
+        Assert.Contains("<value>19200</value>", File.ReadAllText(saved().Single))
     End Sub
 
 End Class

@@ -75,6 +75,16 @@ Namespace My
                 Me("dynDateipfad") = value
             End Set
         End Property
+
+        ''' <summary>
+        ''' Mono saves a setting that was only read at its default as an empty value, so that the
+        ''' next start would find no baud rate: each value is set anew before it is saved.
+        ''' </summary>
+        Private Sub MySettings_SettingsSaving(sender As Object, e As Global.System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each setting As Global.System.Configuration.SettingsProperty In Me.Properties
+                Me(setting.Name) = Me(setting.Name)
+            Next
+        End Sub
     End Class
 End Namespace
 
