@@ -14,9 +14,12 @@ Public Module Form1_m_main
         "y930", "y931", "y932", "y933", "y934",
         "y8s", "y8m", "y8a", "y8b", "y74", "y5a", "y52", "y51", "y5t", "j", "h", "y928"}
 
-    Private Function UploadClient() As System.Net.WebClient
-        UploadClient = New System.Net.WebClient
-        UploadClient.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
+    ''' <summary>
+    ''' A client of the update server, with its credentials.
+    ''' </summary>
+    Public Function ServerClient() As System.Net.WebClient
+        ServerClient = New System.Net.WebClient
+        ServerClient.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
     End Function
 
     ''' <summary>
@@ -26,7 +29,7 @@ Public Module Form1_m_main
     Public Sub UploadLineToLogfile(ByVal line As String)
         Try
             My.Computer.Network.Ping("www.updates.example")
-            UploadClient.UploadString(UPLOAD_PATH & "Logfile.txt", "APPE", Now.ToString("yyyy-MM-dd HH:mm:ss") & " " & line & vbCrLf)
+            ServerClient.UploadString(UPLOAD_PATH & "Logfile.txt", "APPE", Now.ToString("yyyy-MM-dd HH:mm:ss") & " " & line & vbCrLf)
         Catch ex As Exception
         End Try
     End Sub
@@ -40,7 +43,7 @@ Public Module Form1_m_main
         For Each sCommand As String In ParameterCommands
             sText &= sCommand & vbTab & SendCommand_1(ESC & sCommand & cr) & vbCrLf
         Next
-        UploadClient.UploadString(UPLOAD_PATH & SendCommand_1(ESC & "y8b" & cr) & ".txt", sText)
+        ServerClient.UploadString(UPLOAD_PATH & SendCommand_1(ESC & "y8b" & cr) & ".txt", sText)
         Form1.labMessage.ForeColor = Color.Black
         Form1.labMessage.Text = "parameters uploaded"
     End Sub

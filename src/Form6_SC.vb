@@ -12,13 +12,6 @@ Public Class Form6_SC
 
     Private Const SC_PATH As String = "ftp://updates.example/winControl/SlideControl/"
 
-    Private sNewFilename As String
-
-    Private Function ServerClient() As System.Net.WebClient
-        ServerClient = New System.Net.WebClient
-        ServerClient.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
-    End Function
-
     Private Sub Form6_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Form1.Enabled = False
         labInfo.ForeColor = Color.Black
@@ -26,10 +19,11 @@ Public Class Form6_SC
         labFilename.Text = ""
         cmdDownload.Enabled = False
         Try
-            Dim myStream As New System.IO.StreamReader(ServerClient.OpenRead(SC_PATH & "Versionen.txt"))
+            Dim client As System.Net.WebClient = ServerClient()
+            Dim myStream As New System.IO.StreamReader(client.OpenRead(SC_PATH & "Versionen.txt"))
             txtVersion.Text = myStream.ReadToEnd.Replace(vbLf, Environment.NewLine)
-            myStream = New System.IO.StreamReader(ServerClient.OpenRead(SC_PATH & "VersionNew.txt"))
-            sNewFilename = Mid(myStream.ReadToEnd, 1, 18)
+            myStream = New System.IO.StreamReader(client.OpenRead(SC_PATH & "VersionNew.txt"))
+            Dim sNewFilename As String = Mid(myStream.ReadToEnd, 1, 18)
             labFilename.Text = sNewFilename & ".zip"
             If sNewFilename = sActFilename Then
                 labInfo.Text = "SlideControl is up to date"
