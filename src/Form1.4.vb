@@ -324,7 +324,7 @@ Partial Public Class Form1
         sTKoff = SendCommand(ESC + "k008;" + cr, chkTKoff)
 
         'Punkt 2.3 Schreibbereich steuern
-        txtCtrPrint_.Text = SendCommand(ESC + "y74" + cr, txtCtrPrint)
+        txtCtrPrint_.Text = SendCommand(ESC + "y74" + cr, txtCtrPrint_)
 
 
         ' A "?" reply means no value, so a default is used before the controls are filled.
@@ -547,9 +547,9 @@ Partial Public Class Form1
     Private Sub chkTestmode_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTestmode.CheckedChanged
         If noEvent Then Exit Sub
         If chkTestmode.Checked = True Then
-            SendCommand(ESC + "k400;1" + cr, chkSkip)
+            SendCommand(ESC + "k400;1" + cr, chkTestmode)
         Else
-            SendCommand(ESC + "k400;0" + cr, chkSkip)
+            SendCommand(ESC + "k400;0" + cr, chkTestmode)
         End If
         Call Speichern()
     End Sub

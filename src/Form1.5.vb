@@ -11,7 +11,7 @@ Partial Public Class Form1
         End If
         ' The command has the form ESC "y929;" value CR. For example, 40 is sent as ESC "y929;40"
         ' CR.
-        SendCommand(Chr(27) & "y929" & ";" & numDispenserDelay.Value & vbCr, numEndPosition)
+        SendCommand(Chr(27) & "y929" & ";" & numDispenserDelay.Value & vbCr, numDispenserDelay)
         ' The change is not saved yet. The save button stays enabled until the device answers "+"
         ' to the save command.
         cmdSpeichernSetup.Enabled = True
@@ -364,10 +364,9 @@ Partial Public Class Form1
         Dim d As Decimal = 0
         Do
             d = d + 20
-            ' At 5000 the loop exits without writing 5000 to sensor 1. It sets numUrefTSensor3 to
-            ' 3500 instead.
+            ' At 5000 the loop exits without writing 5000 and sets sensor 1 back to 3500.
             If d = 5000 Then
-                numUrefTSensor3.Value = 3500
+                numUrefTSensor1.Value = 3500
                 Exit Do
             Else
                 numUrefTSensor1.Value = d
@@ -384,7 +383,7 @@ Partial Public Class Form1
         Do
             d = d + 20
             If d = 5000 Then
-                numUrefTSensor3.Value = 3500
+                numUrefTSensor2.Value = 3500
                 Exit Do
             Else
                 numUrefTSensor2.Value = d
@@ -482,8 +481,8 @@ Partial Public Class Form1
 
 
         SetFieldColor(Color.Black)
-        sSensorStatus = SendCommand(Chr(27) & "y930" & vbCr, RadioButton1)
-        sFoilSpeed = SendCommand(Chr(27) & "y915" & vbCr, numFoilSpeed)
+        sSensorStatus = SendCommand(Chr(27) & "y930" & vbCr, RadioButton11)
+        sFoilSpeed = SendCommand(Chr(27) & "y915" & vbCr, numTestFoilSpeed)
 
         ' Fallback foil speed 3 is shown when the device gives no answer. noEvent is still True,
         ' so it is not sent back.

@@ -208,7 +208,7 @@ Partial Public Class Form1
             ' Only 1 to 15 characters are sent. Enter outside that range does nothing and the text
             ' stays blue.
             If txtTypeBoard.Text.Length <= 15 And txtTypeBoard.Text.Length >= 1 Then
-                sWert = SendCommand(ChrW(27) & "y8a" & Chr(13), txtTypeDevice)
+                sWert = SendCommand(ChrW(27) & "y8a" & Chr(13), txtTypeBoard)
                 ' Write format is the query command, ";" and the new value.
                 SendCommand(ChrW(27) & "y8a;" & txtTypeBoard.Text & Chr(13), txtTypeBoard)
                 txtTypeBoard.ForeColor = Drawing.Color.Black
