@@ -154,6 +154,7 @@ Partial Public Class Form1
             Dim tempData As String
             SteamDataFW = New StreamReader(ftpRequestFW.OpenRead(uriStringFW))
             tempData = SteamDataFW.ReadToEnd()
+            SteamDataFW.Close()
             ' Only the first 18 characters are compared. Mid returns fewer if the file is shorter.
             ' Any difference, not only a newer name, shows the message.
             sFWavail = Mid(tempData, 1, 18)
@@ -187,6 +188,7 @@ Partial Public Class Form1
                 ftpRequestFW.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
                 SteamDataFW = New StreamReader(ftpRequestFW.OpenRead(uriStringFW))
                 tempData = SteamDataFW.ReadToEnd()
+                SteamDataFW.Close()
                 ' The first 15 characters are compared with the version text the device returned.
                 ' Any mismatch shows "new version available", even when the device is newer.
                 sFWavail = Mid(tempData, 1, 15)

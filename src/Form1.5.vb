@@ -169,32 +169,27 @@ Partial Public Class Form1
 
         ' The reply is expected as "TTTT;RRRR" with four-digit fields. For example, "2500;1234"
         ' gives threshold "2500" and reading "1234". A reply shorter than 9 characters makes
-        ' Substring throw. On "?" only sUrefSensor1 gets the fallback, so the controls below keep
-        ' the previous sUrefTSensor1 and sUrefRSensor1.
+        ' Substring throw. On "?" the fallback "3500;0000" is split the same way.
         If sUrefSensor1 = "?" Then
             sUrefSensor1 = 3500 & ";" & "0000"
-        Else
-            sUrefTSensor1 = sUrefSensor1.Substring(0, 4)
-            sUrefRSensor1 = sUrefSensor1.Substring(5, 4)
         End If
+        sUrefTSensor1 = sUrefSensor1.Substring(0, 4)
+        sUrefRSensor1 = sUrefSensor1.Substring(5, 4)
         If sUrefSensor2 = "?" Then
             sUrefSensor2 = 3500 & ";" & "0000"
-        Else
-            sUrefTSensor2 = sUrefSensor2.Substring(0, 4)
-            sUrefRSensor2 = sUrefSensor2.Substring(5, 4)
         End If
+        sUrefTSensor2 = sUrefSensor2.Substring(0, 4)
+        sUrefRSensor2 = sUrefSensor2.Substring(5, 4)
         If sUrefSensor3 = "?" Then
             sUrefSensor3 = 3500 & ";" & "0000"
-        Else
-            sUrefTSensor3 = sUrefSensor3.Substring(0, 4)
-            sUrefRSensor3 = sUrefSensor3.Substring(5, 4)
         End If
+        sUrefTSensor3 = sUrefSensor3.Substring(0, 4)
+        sUrefRSensor3 = sUrefSensor3.Substring(5, 4)
         If sUrefSensor4 = "?" Then
             sUrefSensor4 = 3500 & ";" & "0000"
-        Else
-            sUrefTSensor4 = sUrefSensor4.Substring(0, 4)
-            sUrefRSensor4 = sUrefSensor4.Substring(5, 4)
         End If
+        sUrefTSensor4 = sUrefSensor4.Substring(0, 4)
+        sUrefRSensor4 = sUrefSensor4.Substring(5, 4)
 
         ' One character per sensor, with "1" meaning active. Index 0 maps to RadioButton1 and
         ' index 9 to RadioButton10. The fallback leaves all ten unchecked. A reply shorter than
@@ -204,16 +199,21 @@ Partial Public Class Form1
         End If
 
 
-        ' The string converts implicitly to Decimal. Non-numeric text throws, and so does a value
-        ' outside the control's Minimum or Maximum.
-        numUrefTSensor1.Value = sUrefTSensor1
-        txtRSensor1.Text = sUrefRSensor1
-        numUrefTSensor2.Value = sUrefTSensor2
-        txtRSensor2.Text = sUrefRSensor2
-        numUrefTSensor3.Value = sUrefTSensor3
-        txtRSensor3.Text = sUrefRSensor3
-        numUrefTSensor4.Value = sUrefTSensor4
-        txtRSensor4.Text = sUrefRSensor4
+        ' The string converts implicitly to Decimal. Non-numeric text, or a value outside the
+        ' control's Minimum or Maximum, is reported, and the remaining controls keep their defaults.
+        Try
+            numUrefTSensor1.Value = sUrefTSensor1
+            txtRSensor1.Text = sUrefRSensor1
+            numUrefTSensor2.Value = sUrefTSensor2
+            txtRSensor2.Text = sUrefRSensor2
+            numUrefTSensor3.Value = sUrefTSensor3
+            txtRSensor3.Text = sUrefRSensor3
+            numUrefTSensor4.Value = sUrefTSensor4
+            txtRSensor4.Text = sUrefRSensor4
+        Catch ex As Exception
+            labMessage.ForeColor = Color.Red
+            labMessage.Text = "+++ one or more parameter not in valid area +++"
+        End Try
 
         If sSensorStatus(0) = "1" Then
             RadioButton1.Checked = True
@@ -525,7 +525,12 @@ Partial Public Class Form1
             RadioButton20.Checked = True
         End If
 
-        numTestFoilSpeed.Value = sFoilSpeed
+        Try
+            numTestFoilSpeed.Value = sFoilSpeed
+        Catch ex As Exception
+            labMessage.ForeColor = Color.Red
+            labMessage.Text = "+++ one or more parameter not in valid area +++"
+        End Try
 
         noEvent = False
 

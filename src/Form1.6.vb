@@ -43,9 +43,14 @@ Partial Public Class Form1
         txtTypeDevice.Text = SendCommand(ChrW(27) & "y8b" & Chr(13), txtTypeDevice)
         txtCtrPrint.Text = SendCommand(ChrW(27) & "y74" & Chr(13), txtCtrPrint)
         txtAdrRDK1.Text = SendCommand(ChrW(27) & "y5a" & Chr(13), txtAdrRDK1)
-        ' The reply is converted implicitly to Decimal, so it has to be numeric and within the
-        ' control's Minimum..Maximum.
-        numTagKennung.Value = SendCommand(ChrW(27) & "y52" & Chr(13), numTagKennung)
+        ' The reply is converted implicitly to Decimal. A reply that is not numeric or not within
+        ' the control's Minimum..Maximum is reported, and the field keeps its default.
+        Try
+            numTagKennung.Value = SendCommand(ChrW(27) & "y52" & Chr(13), numTagKennung)
+        Catch ex As Exception
+            labMessage.ForeColor = Drawing.Color.Red
+            labMessage.Text = "+++ one or more parameter not in valid area +++"
+        End Try
         cmbFehlertoleranz.Text = SendCommand(ChrW(27) & "y51" & Chr(13), cmbFehlertoleranz)
         sTagLesen = SendCommand(ChrW(27) & "y5t" & Chr(13), chkTagLesen)
         ' Only "1" and "0" change the box; any other reply keeps the default True from
@@ -66,8 +71,13 @@ Partial Public Class Form1
         cmbPrintSpeed.Text = sPrintSpeed
         cmbTransportSpeed.Text = sTransportSpeed
         ' The strobe reply is converted to a number and doubled for display, e.g. "12" shows as
-        ' 24. It must therefore be numeric.
-        labStrobe.Text = sStrobe * 2
+        ' 24. A reply that is not numeric is reported, and the default stays.
+        Try
+            labStrobe.Text = sStrobe * 2
+        Catch ex As Exception
+            labMessage.ForeColor = Drawing.Color.Red
+            labMessage.Text = "+++ one or more parameter not in valid area +++"
+        End Try
 
         noEvent = False
     End Sub
@@ -208,16 +218,17 @@ Partial Public Class Form1
             ' Only 1 to 15 characters are sent. Enter outside that range does nothing and the text
             ' stays blue.
             If txtTypeBoard.Text.Length <= 15 And txtTypeBoard.Text.Length >= 1 Then
+                txtTypeBoard.ForeColor = Drawing.Color.Black
                 sWert = SendCommand(ChrW(27) & "y8a" & Chr(13), txtTypeBoard)
                 ' Write format is the query command, ";" and the new value.
                 SendCommand(ChrW(27) & "y8a;" & txtTypeBoard.Text & Chr(13), txtTypeBoard)
-                txtTypeBoard.ForeColor = Drawing.Color.Black
                 labMessage.ForeColor = Drawing.Color.Black
                 labMessage.Text = ""
                 cmdInit.Focus()
             End If
         Else
-            ' Blue marks an edit not yet sent; it turns black once Enter sends it.
+            ' Blue marks an edit not yet sent; Enter turns it black, or red where the device gives
+            ' no answer.
             txtTypeBoard.ForeColor = Drawing.Color.Blue
         End If
 
@@ -231,9 +242,9 @@ Partial Public Class Form1
 
         If e.KeyCode = Keys.Enter Then
             If txtTypeDevice.Text.Length <= 15 And txtTypeDevice.Text.Length >= 1 Then
+                txtTypeDevice.ForeColor = Drawing.Color.Black
                 sWert = SendCommand(ChrW(27) & "y8b" & Chr(13), txtTypeDevice)
                 SendCommand(ChrW(27) & "y8b;" & txtTypeDevice.Text & Chr(13), txtTypeDevice)
-                txtTypeDevice.ForeColor = Drawing.Color.Black
                 labMessage.ForeColor = Drawing.Color.Black
                 labMessage.Text = ""
                 cmdInit.Focus()
@@ -254,9 +265,9 @@ Partial Public Class Form1
             ' Up to 7 characters are sent, an empty field included, since Length >= 0 always
             ' holds.
             If txtCtrPrint.Text.Length <= 7 And txtCtrPrint.Text.Length >= 0 Then
+                txtCtrPrint.ForeColor = Drawing.Color.Black
                 sWert = SendCommand(ChrW(27) & "y74" & Chr(13), txtCtrPrint)
                 SendCommand(ChrW(27) & "y74;" & txtCtrPrint.Text & Chr(13), txtCtrPrint)
-                txtCtrPrint.ForeColor = Drawing.Color.Black
                 labMessage.ForeColor = Drawing.Color.Black
                 labMessage.Text = ""
                 cmdInit.Focus()
@@ -281,7 +292,12 @@ Partial Public Class Form1
         ' not re-enter this handler. Any non-empty reply skips the save.
         If SendCommand(ChrW(27) & "y52;" & numTagKennung.Value & Chr(13), numTagKennung) = "" Then
             noEvent = True
-            numTagKennung.Value = SendCommand(ChrW(27) & "y52" & Chr(13), numTagKennung)
+            Try
+                numTagKennung.Value = SendCommand(ChrW(27) & "y52" & Chr(13), numTagKennung)
+            Catch ex As Exception
+                labMessage.ForeColor = Drawing.Color.Red
+                labMessage.Text = "+++ one or more parameter not in valid area +++"
+            End Try
             noEvent = False
             Speichern()
         End If
@@ -330,7 +346,12 @@ Partial Public Class Form1
         ' write the strobe is re-read and doubled as in menuSystem_Click.
         If SendCommand(ChrW(27) & "j" & cmbPrintSpeed.Text & Chr(13), cmbPrintSpeed) = "" Then
             sStrobe = SendCommand(ChrW(27) & "y928" & Chr(13), labStrobe)
-            labStrobe.Text = sStrobe * 2
+            Try
+                labStrobe.Text = sStrobe * 2
+            Catch ex As Exception
+                labMessage.ForeColor = Drawing.Color.Red
+                labMessage.Text = "+++ one or more parameter not in valid area +++"
+            End Try
             Speichern()
         End If
         cmdExit.Focus()

@@ -29,7 +29,7 @@ Public Class Form4_BL
         cmdExit.Enabled = True
 
         If Not Form1.SerialPort1.IsOpen Then
-            ' Marks that this form opened the port, so Exit closes it again.
+            ' Marks that this form opened the port, so Exit or the close box closes it again.
             boNoCOM = True
             Try
                 Form1.SerialPort1.PortName = Form1.cmbCOM.Text
@@ -64,6 +64,7 @@ Public Class Form4_BL
 
     Private Sub Form4_FormClosing(sender As Object,ByVal e As System.Windows.Forms.FormClosingEventArgs) _
         Handles MyBase.FormClosing
+        If boNoCOM And Form1.SerialPort1.IsOpen Then Form1.SerialPort1.Close()
         Form1.Enabled = True
     End Sub
 

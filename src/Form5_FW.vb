@@ -20,6 +20,7 @@ Public Class Form5_FW
         labInfo.Text = ""
         labFilename.Text = ""
         cmdJumpToBL.Enabled = False
+        cmdDownload.Enabled = False
         cmdExit.Enabled = True
         ProgressBar1.Visible = False
         Form1.txtConInfo.Text = SendCommand(Chr(27) & "!v" & vbCr, Form1.txtConInfo)
@@ -35,15 +36,18 @@ Public Class Form5_FW
                 Dim strWebInfo As WebClient = New WebClient
                 Dim userCredential As System.Net.ICredentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
                 strWebInfo.Credentials = userCredential
-                Dim myStream As New StreamReader(strWebInfo.OpenRead(sVersions), System.Text.Encoding.UTF7)
+                Dim myStream As New StreamReader(strWebInfo.OpenRead(sVersions), System.Text.Encoding.Default)
                 ' Read the contents into a string variable
                 sVersion = myStream.ReadToEnd
+                myStream.Close()
                 txtVersion.Text = sVersion.Replace(vbLf, Environment.NewLine)
                 Dim myStream1 As New StreamReader(strWebInfo.OpenRead(sVersionNew))
                 ' Read the contents into a string variable
                 sVersion = myStream1.ReadToEnd
+                myStream1.Close()
                 Dim sCurrentVersion = Mid(sVersion, 1, 15)
                 sNewFilename = Mid(sVersion, 17, 14)
+                cmdDownload.Enabled = True
 
 
                 If sCurrentVersion = Form1.txtConInfo.Text Then

@@ -22,8 +22,10 @@ Public Class Form6_SC
             Dim client As System.Net.WebClient = ServerClient()
             Dim myStream As New System.IO.StreamReader(client.OpenRead(SC_PATH & "Versionen.txt"))
             txtVersion.Text = myStream.ReadToEnd.Replace(vbLf, Environment.NewLine)
+            myStream.Close()
             myStream = New System.IO.StreamReader(client.OpenRead(SC_PATH & "VersionNew.txt"))
             Dim sNewFilename As String = Mid(myStream.ReadToEnd, 1, 18)
+            myStream.Close()
             labFilename.Text = sNewFilename & ".zip"
             If sNewFilename = sActFilename Then
                 labInfo.Text = "SlideControl is up to date"

@@ -108,6 +108,17 @@ Public Class PageTests
                 main.cmdSpeichernSensors.PerformClick()
                 Assert.True(LogEndsWith("y932;3500", "y932", "S"))
                 Assert.False(main.cmdSpeichernSensors.Enabled)
+
+                SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y931;6000" & vbCr)
+                Try
+                    main.cmdRefresh.PerformClick()
+                    Assert.Equal("+++ one or more parameter not in valid area +++", main.labMessage.Text)
+                    main.numUrefTSensor2.Value = 3480
+                    Assert.True(LogEndsWith("y932;3480", "y932"))
+                Finally
+                    SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y931;3500" & vbCr)
+                    SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y932;3500" & vbCr)
+                End Try
             End Sub)
     End Sub
 
@@ -130,6 +141,16 @@ Public Class PageTests
                 main.numTestFoilSpeed.Value = 4
                 Assert.True(LogEndsWith("y915;4", "y915", "S"))
                 main.numTestFoilSpeed.Value = 3
+
+                SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y915;150" & vbCr)
+                Try
+                    main.cmdRefresh.PerformClick()
+                    Assert.Equal("+++ one or more parameter not in valid area +++", main.labMessage.Text)
+                    main.numTestFoilSpeed.Value = 4
+                    Assert.True(LogEndsWith("y915;4", "y915", "S"))
+                Finally
+                    SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y915;3" & vbCr)
+                End Try
             End Sub)
     End Sub
 
@@ -151,6 +172,20 @@ Public Class PageTests
                 Assert.Equal("24", main.labStrobe.Text)
                 main.cmbPrintSpeed.SelectedItem = "50"
 
+                ' A firmware that knows neither tag code nor strobe answers "?"; the page still loads.
+                SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y52;?" & vbCr)
+                SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y928;?" & vbCr)
+                Try
+                    main.cmdRefresh.PerformClick()
+                    Assert.Equal("+++ one or more parameter not in valid area +++", main.labMessage.Text)
+                    main.cmbPrintSpeed.SelectedItem = "75"
+                    Assert.True(LogEndsWith("j75", "y928", "S"))
+                Finally
+                    SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y52;7800" & vbCr)
+                    SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y928;12" & vbCr)
+                    main.cmbPrintSpeed.SelectedItem = "50"
+                End Try
+
                 main.txtCtrPrint.Text = "99"
                 GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.txtCtrPrint, {New KeyEventArgs(Keys.Enter)})
                 Assert.True(LogEndsWith("y74", "y74;99"))
@@ -162,6 +197,10 @@ Public Class PageTests
                 Assert.Contains("y8m;c" & vbLf & "!!" & vbLf, PrinterLog())
                 Assert.Contains("Macro: erased", File.ReadAllText(Path.Combine(State, "ftp/winControl/SlideControl/Upload/Logfile.txt")))
                 Assert.False(main.SerialPort1.IsOpen)
+
+                ' Enter with no device: the field stays red.
+                GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.txtCtrPrint, {New KeyEventArgs(Keys.Enter)})
+                Assert.Equal(Drawing.Color.Red, main.txtCtrPrint.ForeColor)
             End Sub)
     End Sub
 
