@@ -69,11 +69,6 @@ Public Class Form4_BL
     End Sub
 
     Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
-        If boNoCOM = True Then
-            If Form1.SerialPort1.IsOpen Then
-                Form1.SerialPort1.Close()
-            End If
-        End If
         Form1.Enabled = True
         Me.Close()
     End Sub
