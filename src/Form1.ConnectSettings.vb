@@ -110,7 +110,6 @@ Partial Public Class Form1
         End If
 
 
-        'Punkt 1.9
         ' open setting display
         txtConInfo.Text = SendCommand(ESC + "!v" + cr, txtConInfo)
         ' A "?" reply is handled as a missing response: the settings buttons stay disabled and
@@ -122,7 +121,6 @@ Partial Public Class Form1
         Else
             cmdRefresh.Enabled = True
             cmdReset.Enabled = True
-            'Punkt 1.10
             cmdDisplayRefresh.Enabled = True
             cmdDisplayFF.Enabled = True
             cmdDisplayDC.Enabled = True
@@ -130,7 +128,6 @@ Partial Public Class Form1
             cmdDisplayClear.Enabled = True
 
 
-            'Punkt 1.3
             boConnected = True
             Display()
         End If
@@ -171,7 +168,6 @@ Partial Public Class Form1
 
 
         '##FW-Update
-        'Punkt 3.3
         If _SLIDE_VERSION = True Then
 
             Try
@@ -232,14 +228,12 @@ Partial Public Class Form1
 
         ' menu bar
         menuSetting.Enabled = False
-        'Punkt 1.1
         menuSetup.Enabled = False
         menuSensors.Enabled = False
         menuTest.Enabled = False
-        'Punkt 8.1
         menuSystem.Enabled = False
 
-        'Punkt 1.5 Stop Firmware-Update
+        'Stop Firmware-Update
         FirmwareUpdateToolStripMenuItem.Enabled = False
 
         'Parameter-Upload
@@ -250,12 +244,9 @@ Partial Public Class Form1
         cmbBaud.Enabled = True
         cmdConnect.Enabled = True
         cmdDisconnect.Enabled = False
-        'Punkt 1.4
         cmdSpeichernSetup.Enabled = False
-        'Punkt 1.9
         cmdRefresh.Enabled = False
         cmdReset.Enabled = False
-        'Punkt 1.10
         cmdDisplayRefresh.Enabled = False
         cmdDisplayFF.Enabled = False
         cmdDisplayDC.Enabled = False
@@ -292,7 +283,6 @@ Partial Public Class Form1
 
         boTasteRefresh = False
 
-        'Punkt 1.2
         noEvent = True
         'zeige ????
         SetFieldColor(Drawing.Color.Gray)
@@ -312,20 +302,17 @@ Partial Public Class Form1
         sFoilSpeed = SendCommand(ESC + "y915" + cr, numFoilSpeed)
         sFoilType = SendCommand(ESC + "y916" + cr, cmbFoilType)
 
-        'Punkt 1.6
         sPrintKey = SendCommand(ESC + "k001;" + cr, radPrintKeyNo)
-        'Punkt 1.12
         sLanguage = SendCommand(ESC + "k010;" + cr, radEnglish)
-        'Punkt 1.13
         sTransparent = SendCommand(ESC + "k200;" + cr, radTransparentNo)
-        ' Punkt 1.14 testmode
+        ' testmode
         sTestmode = SendCommand(ESC + "k400;" + cr, chkTestmode)
-        ' Punkt 1.15 skip echo
+        ' skip echo
         sSkip = SendCommand(ESC + "k080;" + cr, chkSkip)
-        'Punkt 1.17 Einstellung Temperaturablenkung ein/aus
+        'Einstellung Temperaturablenkung ein/aus
         sTKoff = SendCommand(ESC + "k008;" + cr, chkTKoff)
 
-        'Punkt 2.3 Schreibbereich steuern
+        'Schreibbereich steuern
         txtCtrPrint_.Text = SendCommand(ESC + "y74" + cr, txtCtrPrint_)
 
 
@@ -348,7 +335,7 @@ Partial Public Class Form1
             numXshift.Value = sXshift
             numYshift.Value = sYshift
             numContrast.Value = sContrast
-            numFoilSpeed.Value = sFoilSpeed      'Punkt 2.8
+            numFoilSpeed.Value = sFoilSpeed
 
             ' Indexes 0 to 5 must match the mapping in cmbFoilType_SelectedIndexChanged. Any other
             ' value leaves the combo text unchanged.
@@ -568,7 +555,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub chkTKoff_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTKoff.CheckedChanged
-        'Punkt 1.17 Einstellung Temperaturablenkung ein/aus
+        'Einstellung Temperaturablenkung ein/aus
         If noEvent Then Exit Sub
         If chkTKoff.Checked = True Then
             SendCommand(ESC + "k008;1" + cr, chkTKoff)
@@ -614,7 +601,6 @@ Partial Public Class Form1
         Display()
 
         boTasteRefresh = False
-        'Punkt 1.2
         noEvent = True
         'zeige ????
         SetFieldColor(Drawing.Color.Gray)
