@@ -71,7 +71,7 @@ Partial Public Class Form1
             Application.DoEvents()
             ' Blocks the UI thread so the message stays visible before the disconnect clears the
             ' connection.
-            Thread.Sleep(T_STEPPER_HP)
+            Thread.Sleep(2000)
 
             cmdDisconnect.PerformClick()
             Exit Sub
@@ -317,13 +317,13 @@ Partial Public Class Form1
 
 
         ' A "?" reply means no value, so a default is used before the controls are filled.
-        If sDensity = "?" Then sDensity = 0
+        If sDensity = "?" Then sDensity = DENSITY
         If sWidth = "?" Then sWidth = BREITE
         If sHigh = "?" Then sHigh = HIGH
-        If sXshift = "?" Then sXshift = 0
-        If sYshift = "?" Then sYshift = 0
+        If sXshift = "?" Then sXshift = XSHIFT
+        If sYshift = "?" Then sYshift = YSHIFT
         If sContrast = "?" Then sContrast = CONTRAST
-        If sFoilSpeed = "?" Then sFoilSpeed = 3
+        If sFoilSpeed = "?" Then sFoilSpeed = FOILSPEED
         If sFoilType = "?" Then sFoilType = FOILTYPE
 
         'Angezeigte Daten den Steuerelementen zuweisen==================================================================
@@ -570,15 +570,15 @@ Partial Public Class Form1
     ''' stored one by one. Language and test mode are left as they are.
     ''' </summary>
     Private Sub cmdDefPrintKey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefSettings.Click
-        cmbDensity.Text = 0
-        numWidth.Value = 26
-        numHigh.Value = 20
-        numXshift.Value = 0
-        numYshift.Value = 0
-        numContrast.Value = 36
-        numFoilSpeed.Value = 3
+        cmbDensity.Text = DENSITY
+        numWidth.Value = BREITE
+        numHigh.Value = HIGH
+        numXshift.Value = XSHIFT
+        numYshift.Value = YSHIFT
+        numContrast.Value = CONTRAST
+        numFoilSpeed.Value = FOILSPEED
         cmbFoilType.Text = FOILTYPE
-        numResistor.Value = 1500
+        numResistor.Value = RESISTOR
         radPrintKeyNo.Checked = True
         radTransparentNo.Checked = True
         chkTKoff.Checked = False
@@ -619,13 +619,13 @@ Partial Public Class Form1
         sDispenserDelay = SendCommand(ESC + "y929" + cr, numDispenserDelay)
 
         ' A "?" reply means no value, so a default is used before the controls are filled.
-        If sTofPosition = "?" Then sTofPosition = 240
-        If sEndPosition = "?" Then sEndPosition = 240
+        If sTofPosition = "?" Then sTofPosition = TOF_POSITION
+        If sEndPosition = "?" Then sEndPosition = END_POSITION
         If sDispenserDelay = "?" Then sDispenserDelay = DISPENSER_DELAY
-        If sUrefStepperFP = "?" Then sUrefStepperFP = 2500
+        If sUrefStepperFP = "?" Then sUrefStepperFP = T_STEPPER_FP
         If sUrefStepperHP = "?" Then sUrefStepperHP = T_STEPPER_HP
-        If sUrefAufwickler = "?" Then sUrefAufwickler = 2500
-        If sUrefFeeder = "?" Then sUrefFeeder = 2500
+        If sUrefAufwickler = "?" Then sUrefAufwickler = T_AUFWICKLER
+        If sUrefFeeder = "?" Then sUrefFeeder = T_FEEDER
         If sResistor = "?" Then sResistor = RESISTOR
 
         ' A value outside a control's range throws, and the remaining controls keep their

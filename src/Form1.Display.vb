@@ -321,9 +321,9 @@ Partial Public Class Form1
             labMessage.ForeColor = System.Drawing.Color.Red
             labMessage.Text = SerialPort1.PortName & ": invalid device"
             Application.DoEvents()
-            ' DoEvents has already painted the message, and the UI then stays blocked for
-            ' T_STEPPER_HP before disconnecting.
-            Threading.Thread.Sleep(T_STEPPER_HP)
+            ' DoEvents has already painted the message, and the UI then stays blocked for two
+            ' seconds before disconnecting.
+            Threading.Thread.Sleep(2000)
             cmdDisconnect.PerformClick()
             Exit Sub
         End If

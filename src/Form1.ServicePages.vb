@@ -67,25 +67,25 @@ Partial Public Class Form1
     ''' the value actually changes and noEvent is False.
     ''' </summary>
     Private Sub cmdDefTofPosition_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefTofPosition.Click
-        numTofPosition.Value = 240
+        numTofPosition.Value = TOF_POSITION
     End Sub
     Private Sub cmdDefEndPosition_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefEndPosition.Click
-        numEndPosition.Value = 240
+        numEndPosition.Value = END_POSITION
     End Sub
     Private Sub cmdDefDispenserDelay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefDispenserDelay.Click
-        numDispenserDelay.Value = 40
+        numDispenserDelay.Value = DISPENSER_DELAY
     End Sub
     Private Sub cmdDefUrefStepperFP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefUrefStepperFP.Click
-        numUrefStepperFP.Value = 2500
+        numUrefStepperFP.Value = T_STEPPER_FP
     End Sub
     Private Sub cmdDefUrefStepperHP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefUrefStepperHP.Click
-        numUrefStepperHP.Value = 2000
+        numUrefStepperHP.Value = T_STEPPER_HP
     End Sub
     Private Sub cmdDefUrefAufwickler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefUrefAufwickler.Click
-        numUrefAufwickler.Value = 2500
+        numUrefAufwickler.Value = T_AUFWICKLER
     End Sub
     Private Sub cmdDefUrefFeeder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefUrefFeeder.Click
-        numUrefFeeder.Value = 2500
+        numUrefFeeder.Value = T_FEEDER
     End Sub
 
     Private Sub cmdSpeichernSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSpeichernSetup.Click
@@ -171,22 +171,22 @@ Partial Public Class Form1
         ' gives threshold "2500" and reading "1234". A reply shorter than 9 characters makes
         ' Substring throw. On "?" the fallback "3500;0000" is split the same way.
         If sUrefSensor1 = "?" Then
-            sUrefSensor1 = 3500 & ";" & "0000"
+            sUrefSensor1 = T_SENSOR1 & ";" & "0000"
         End If
         sUrefTSensor1 = sUrefSensor1.Substring(0, 4)
         sUrefRSensor1 = sUrefSensor1.Substring(5, 4)
         If sUrefSensor2 = "?" Then
-            sUrefSensor2 = 3500 & ";" & "0000"
+            sUrefSensor2 = T_SENSOR2 & ";" & "0000"
         End If
         sUrefTSensor2 = sUrefSensor2.Substring(0, 4)
         sUrefRSensor2 = sUrefSensor2.Substring(5, 4)
         If sUrefSensor3 = "?" Then
-            sUrefSensor3 = 3500 & ";" & "0000"
+            sUrefSensor3 = T_SENSOR3 & ";" & "0000"
         End If
         sUrefTSensor3 = sUrefSensor3.Substring(0, 4)
         sUrefRSensor3 = sUrefSensor3.Substring(5, 4)
         If sUrefSensor4 = "?" Then
-            sUrefSensor4 = 3500 & ";" & "0000"
+            sUrefSensor4 = T_SENSOR4 & ";" & "0000"
         End If
         sUrefTSensor4 = sUrefSensor4.Substring(0, 4)
         sUrefRSensor4 = sUrefSensor4.Substring(5, 4)
@@ -259,7 +259,7 @@ Partial Public Class Form1
         SendCommand(Chr(27) & "y931" & ";" & numUrefTSensor1.Value & vbCr, numUrefTSensor1)
         sUrefSensor1 = SendCommand(Chr(27) & "y931" & vbCr, numUrefTSensor1)
         If sUrefSensor1 = "?" Then
-            sUrefSensor1 = 3500 & ";" & "0000"
+            sUrefSensor1 = T_SENSOR1 & ";" & "0000"
         Else
             sUrefTSensor1 = sUrefSensor1.Substring(0, 4)
             sUrefRSensor1 = sUrefSensor1.Substring(5, 4)
@@ -289,7 +289,7 @@ Partial Public Class Form1
 
         sUrefSensor2 = SendCommand(Chr(27) & "y932" & vbCr, numUrefTSensor2)
         If sUrefSensor2 = "?" Then
-            sUrefSensor2 = 3500 & ";" & "0000"
+            sUrefSensor2 = T_SENSOR2 & ";" & "0000"
         Else
             sUrefTSensor2 = sUrefSensor2.Substring(0, 4)
             sUrefRSensor2 = sUrefSensor2.Substring(5, 4)
@@ -312,7 +312,7 @@ Partial Public Class Form1
         SendCommand(Chr(27) & "y933" & ";" & numUrefTSensor3.Value & vbCr, numUrefTSensor3)
         sUrefSensor3 = SendCommand(Chr(27) & "y933" & vbCr, numUrefTSensor3)
         If sUrefSensor3 = "?" Then
-            sUrefSensor3 = 3500 & ";" & "0000"
+            sUrefSensor3 = T_SENSOR3 & ";" & "0000"
         Else
             sUrefTSensor3 = sUrefSensor3.Substring(0, 4)
             sUrefRSensor3 = sUrefSensor3.Substring(5, 4)
@@ -336,7 +336,7 @@ Partial Public Class Form1
         SendCommand(Chr(27) & "y934" & ";" & numUrefTSensor4.Value & vbCr, numUrefTSensor4)
         sUrefSensor4 = SendCommand(Chr(27) & "y934" & vbCr, numUrefTSensor4)
         If sUrefSensor4 = "?" Then
-            sUrefSensor4 = 3500 & ";" & "0000"
+            sUrefSensor4 = T_SENSOR4 & ";" & "0000"
         Else
             sUrefTSensor4 = sUrefSensor4.Substring(0, 4)
             sUrefRSensor4 = sUrefSensor4.Substring(5, 4)
@@ -366,14 +366,14 @@ Partial Public Class Form1
             d = d + 20
             ' At 5000 the loop exits without writing 5000 and sets sensor 1 back to 3500.
             If d = 5000 Then
-                numUrefTSensor1.Value = 3500
+                numUrefTSensor1.Value = T_SENSOR1
                 Exit Do
             Else
                 numUrefTSensor1.Value = d
                 ' DoEvents keeps the form responsive during the ramp, so other handlers can run
-                ' between steps, including another ramp. Each step also waits HIGH milliseconds.
+                ' between steps, including another ramp. Each step also waits 20 milliseconds.
                 Application.DoEvents()
-                System.Threading.Thread.Sleep(HIGH)
+                System.Threading.Thread.Sleep(20)
             End If
         Loop Until sUrefRSensor1 >= 2500
     End Sub
@@ -383,12 +383,12 @@ Partial Public Class Form1
         Do
             d = d + 20
             If d = 5000 Then
-                numUrefTSensor2.Value = 3500
+                numUrefTSensor2.Value = T_SENSOR2
                 Exit Do
             Else
                 numUrefTSensor2.Value = d
                 Application.DoEvents()
-                System.Threading.Thread.Sleep(HIGH)
+                System.Threading.Thread.Sleep(20)
             End If
         Loop Until sUrefRSensor2 >= 2500
         Application.DoEvents()
@@ -399,12 +399,12 @@ Partial Public Class Form1
         Do
             d = d + 20
             If d = 5000 Then
-                numUrefTSensor3.Value = 3500
+                numUrefTSensor3.Value = T_SENSOR3
                 Exit Do
             Else
                 numUrefTSensor3.Value = d
                 Application.DoEvents()
-                System.Threading.Thread.Sleep(HIGH)
+                System.Threading.Thread.Sleep(20)
             End If
         Loop Until sUrefRSensor3 >= 2500
     End Sub
@@ -414,12 +414,12 @@ Partial Public Class Form1
         Do
             d = d + 20
             If d = 5000 Then
-                numUrefTSensor4.Value = 3500
+                numUrefTSensor4.Value = T_SENSOR4
                 Exit Do
             Else
                 numUrefTSensor4.Value = d
                 Application.DoEvents()
-                System.Threading.Thread.Sleep(HIGH)
+                System.Threading.Thread.Sleep(20)
             End If
         Loop Until sUrefRSensor4 >= 2500
     End Sub
@@ -487,7 +487,7 @@ Partial Public Class Form1
         ' Fallback foil speed 3 is shown when the device gives no answer. noEvent is still True,
         ' so it is not sent back.
         If sFoilSpeed = "?" Then
-            sFoilSpeed = 3
+            sFoilSpeed = FOILSPEED
         End If
 
         If sSensorStatus = "?" Then

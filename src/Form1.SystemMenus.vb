@@ -431,15 +431,15 @@ Partial Public Class Form1
         labMessage.Text = ""
         txtConInfo.Text = "*******************"
 
-        cmbDensity.Text = 0
-        numWidth.Value = 26
-        numHigh.Value = 20
-        numXshift.Value = 0
-        numYshift.Value = 0
-        numContrast.Value = 36
-        numFoilSpeed.Value = 3
+        cmbDensity.Text = DENSITY
+        numWidth.Value = BREITE
+        numHigh.Value = HIGH
+        numXshift.Value = XSHIFT
+        numYshift.Value = YSHIFT
+        numContrast.Value = CONTRAST
+        numFoilSpeed.Value = FOILSPEED
         cmbFoilType.Text = FOILTYPE
-        numResistor.Value = 1500
+        numResistor.Value = RESISTOR
 
         radPrintKeyNo.Checked = True
         radEnglish.Checked = True
@@ -448,24 +448,24 @@ Partial Public Class Form1
         chkSkip.Checked = False
         chkTKoff.Checked = False
 
-        numTofPosition.Value = 240
-        numEndPosition.Value = 240
-        numDispenserDelay.Value = 40
+        numTofPosition.Value = TOF_POSITION
+        numEndPosition.Value = END_POSITION
+        numDispenserDelay.Value = DISPENSER_DELAY
 
-        numUrefStepperFP.Value = 2500
-        numUrefStepperHP.Value = 2000
-        numUrefAufwickler.Value = 2500
-        numUrefFeeder.Value = 2500
-        numUrefTSensor1.Value = 3500
-        numUrefTSensor2.Value = 3500
-        numUrefTSensor3.Value = 3500
-        numUrefTSensor4.Value = 3500
+        numUrefStepperFP.Value = T_STEPPER_FP
+        numUrefStepperHP.Value = T_STEPPER_HP
+        numUrefAufwickler.Value = T_AUFWICKLER
+        numUrefFeeder.Value = T_FEEDER
+        numUrefTSensor1.Value = T_SENSOR1
+        numUrefTSensor2.Value = T_SENSOR2
+        numUrefTSensor3.Value = T_SENSOR3
+        numUrefTSensor4.Value = T_SENSOR4
         txtRSensor1.Text = ""
         txtRSensor2.Text = ""
         txtRSensor3.Text = ""
         txtRSensor4.Text = ""
 
-        numTestFoilSpeed.Value = 3
+        numTestFoilSpeed.Value = FOILSPEED
 
         chkSetup.Checked = False
         chkMakro.Checked = False
@@ -477,7 +477,7 @@ Partial Public Class Form1
         ' These defaults stay visible where the device reply is not understood, e.g. chkTagLesen
         ' when the reply is neither "1" nor "0".
         chkTagLesen.Checked = True
-        cmbFehlertoleranz.Text = 1
+        cmbFehlertoleranz.Text = RFID_FEHLERTOLERANZ
         numTagKennung.Text = RFID_TAG_KENNUNG
         cmbPrintSpeed.Text = PRINT_SPEED
         cmbTransportSpeed.Text = TRANSPORT_SPEED
