@@ -11,7 +11,7 @@ Partial Public Class Form1
         End If
         ' The command has the form ESC "y929;" value CR. For example, 40 is sent as ESC "y929;40"
         ' CR.
-        SendCommand(Chr(27) & "y929" & ";" & numDispenserDelay.Value & vbCr, numDispenserDelay)
+        SendCommand(ESC & "y929" & ";" & numDispenserDelay.Value & vbCr, numDispenserDelay)
         ' The change is not saved yet. The save button stays enabled until the device answers "+"
         ' to the save command.
         cmdSpeichernSetup.Enabled = True
@@ -22,7 +22,7 @@ Partial Public Class Form1
         If noEvent Then
             Exit Sub
         End If
-        SendCommand(Chr(27) & "y923" & ";" & numUrefStepperFP.Value & vbCr, numUrefStepperFP)
+        SendCommand(ESC & "y923" & ";" & numUrefStepperFP.Value & vbCr, numUrefStepperFP)
         cmdSpeichernSetup.Enabled = True
         cmdSpeichernSetup.Focus()
     End Sub
@@ -30,7 +30,7 @@ Partial Public Class Form1
         If noEvent Then
             Exit Sub
         End If
-        SendCommand(Chr(27) & "y924" & ";" & numUrefStepperHP.Value & vbCr, numUrefStepperHP)
+        SendCommand(ESC & "y924" & ";" & numUrefStepperHP.Value & vbCr, numUrefStepperHP)
         cmdSpeichernSetup.Enabled = True
         cmdSpeichernSetup.Focus()
     End Sub
@@ -39,7 +39,7 @@ Partial Public Class Form1
         If noEvent Then
             Exit Sub
         End If
-        SendCommand(Chr(27) & "y925" & ";" & numUrefAufwickler.Value & vbCr, numUrefAufwickler)
+        SendCommand(ESC & "y925" & ";" & numUrefAufwickler.Value & vbCr, numUrefAufwickler)
         cmdSpeichernSetup.Enabled = True
         cmdSpeichernSetup.Focus()
     End Sub
@@ -48,7 +48,7 @@ Partial Public Class Form1
         If noEvent Then
             Exit Sub
         End If
-        SendCommand(Chr(27) & "y926" & ";" & numUrefFeeder.Value & vbCr, numUrefFeeder)
+        SendCommand(ESC & "y926" & ";" & numUrefFeeder.Value & vbCr, numUrefFeeder)
         cmdSpeichernSetup.Enabled = True
         cmdSpeichernSetup.Focus()
     End Sub
@@ -57,7 +57,7 @@ Partial Public Class Form1
         If noEvent Then
             Exit Sub
         End If
-        SendCommand(Chr(27) & "y927" & ";" & numResistor.Value & vbCr, numResistor)
+        SendCommand(ESC & "y927" & ";" & numResistor.Value & vbCr, numResistor)
         cmdSpeichernSetup.Enabled = True
         cmdSpeichernSetup.Focus()
     End Sub
@@ -94,7 +94,7 @@ Partial Public Class Form1
         ' Clearing the input first makes ReadTo return the reply to this save command, not bytes
         ' left from earlier commands.
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "S" & vbCr)
+        SerialPort1.Write(ESC & "S" & vbCr)
         Try
             ' ReadTo blocks the UI thread until a CR arrives or the read timeout expires. A
             ' timeout lands in the Catch, and so does an empty reply, which makes PseudoBuffer(0)
@@ -161,11 +161,11 @@ Partial Public Class Form1
         SetFieldColor(Color.Black)
         ' SendCommand returning "?" is treated as no usable answer, and each value falls back
         ' below.
-        sSensorStatus = SendCommand(Chr(27) & "y930" & vbCr, RadioButton1)
-        sUrefSensor1 = SendCommand(Chr(27) & "y931" & vbCr, numUrefTSensor1)
-        sUrefSensor2 = SendCommand(Chr(27) & "y932" & vbCr, numUrefTSensor2)
-        sUrefSensor3 = SendCommand(Chr(27) & "y933" & vbCr, numUrefTSensor3)
-        sUrefSensor4 = SendCommand(Chr(27) & "y934" & vbCr, numUrefTSensor4)
+        sSensorStatus = SendCommand(ESC & "y930" & vbCr, RadioButton1)
+        sUrefSensor1 = SendCommand(ESC & "y931" & vbCr, numUrefTSensor1)
+        sUrefSensor2 = SendCommand(ESC & "y932" & vbCr, numUrefTSensor2)
+        sUrefSensor3 = SendCommand(ESC & "y933" & vbCr, numUrefTSensor3)
+        sUrefSensor4 = SendCommand(ESC & "y934" & vbCr, numUrefTSensor4)
 
         ' The reply is expected as "TTTT;RRRR" with four-digit fields. For example, "2500;1234"
         ' gives threshold "2500" and reading "1234". A reply shorter than 9 characters makes
@@ -256,8 +256,8 @@ Partial Public Class Form1
         ' Write the new threshold, then read the sensor back. The read reply carries a third field
         ' at index 10 with the sensor state. For example, "2500;1234;1" gives threshold 2500,
         ' reading 1234 and state "1".
-        SendCommand(Chr(27) & "y931" & ";" & numUrefTSensor1.Value & vbCr, numUrefTSensor1)
-        sUrefSensor1 = SendCommand(Chr(27) & "y931" & vbCr, numUrefTSensor1)
+        SendCommand(ESC & "y931" & ";" & numUrefTSensor1.Value & vbCr, numUrefTSensor1)
+        sUrefSensor1 = SendCommand(ESC & "y931" & vbCr, numUrefTSensor1)
         If sUrefSensor1 = "?" Then
             sUrefSensor1 = T_SENSOR1 & ";" & "0000"
         Else
@@ -285,9 +285,9 @@ Partial Public Class Form1
         If noEvent Then
             Exit Sub
         End If
-        SendCommand(Chr(27) & "y932" & ";" & numUrefTSensor2.Value & vbCr, numUrefTSensor2)
+        SendCommand(ESC & "y932" & ";" & numUrefTSensor2.Value & vbCr, numUrefTSensor2)
 
-        sUrefSensor2 = SendCommand(Chr(27) & "y932" & vbCr, numUrefTSensor2)
+        sUrefSensor2 = SendCommand(ESC & "y932" & vbCr, numUrefTSensor2)
         If sUrefSensor2 = "?" Then
             sUrefSensor2 = T_SENSOR2 & ";" & "0000"
         Else
@@ -309,8 +309,8 @@ Partial Public Class Form1
         If noEvent Then
             Exit Sub
         End If
-        SendCommand(Chr(27) & "y933" & ";" & numUrefTSensor3.Value & vbCr, numUrefTSensor3)
-        sUrefSensor3 = SendCommand(Chr(27) & "y933" & vbCr, numUrefTSensor3)
+        SendCommand(ESC & "y933" & ";" & numUrefTSensor3.Value & vbCr, numUrefTSensor3)
+        sUrefSensor3 = SendCommand(ESC & "y933" & vbCr, numUrefTSensor3)
         If sUrefSensor3 = "?" Then
             sUrefSensor3 = T_SENSOR3 & ";" & "0000"
         Else
@@ -333,8 +333,8 @@ Partial Public Class Form1
         If noEvent Then
             Exit Sub
         End If
-        SendCommand(Chr(27) & "y934" & ";" & numUrefTSensor4.Value & vbCr, numUrefTSensor4)
-        sUrefSensor4 = SendCommand(Chr(27) & "y934" & vbCr, numUrefTSensor4)
+        SendCommand(ESC & "y934" & ";" & numUrefTSensor4.Value & vbCr, numUrefTSensor4)
+        sUrefSensor4 = SendCommand(ESC & "y934" & vbCr, numUrefTSensor4)
         If sUrefSensor4 = "?" Then
             sUrefSensor4 = T_SENSOR4 & ";" & "0000"
         Else
@@ -431,7 +431,7 @@ Partial Public Class Form1
         cmdSpeichernSensors.Text = "SPEICHERN"
         cmdSpeichernSensors.ForeColor = Color.Blue
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "S" & vbCr)
+        SerialPort1.Write(ESC & "S" & vbCr)
         Try
             PseudoBuffer = SerialPort1.ReadTo(vbCr)
             If PseudoBuffer(0) = "+" Then
@@ -481,8 +481,8 @@ Partial Public Class Form1
 
 
         SetFieldColor(Color.Black)
-        sSensorStatus = SendCommand(Chr(27) & "y930" & vbCr, RadioButton11)
-        sFoilSpeed = SendCommand(Chr(27) & "y915" & vbCr, numTestFoilSpeed)
+        sSensorStatus = SendCommand(ESC & "y930" & vbCr, RadioButton11)
+        sFoilSpeed = SendCommand(ESC & "y915" & vbCr, numTestFoilSpeed)
 
         ' Fallback foil speed 3 is shown when the device gives no answer. noEvent is still True,
         ' so it is not sent back.
@@ -543,32 +543,32 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub cmdTestTransportgeschwindigkeit_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestTransportgeschwindigkeit.MouseDown
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y941" & ";" & 1 & vbCr)
+        SerialPort1.Write(ESC & "y941" & ";" & 1 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     Private Sub cmdTestTransportgeschwindigkeit_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestTransportgeschwindigkeit.MouseUp
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y941" & ";" & 0 & vbCr)
+        SerialPort1.Write(ESC & "y941" & ";" & 0 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     Private Sub cmdTestDruckgeschwindigkeit_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestDruckgeschwindigkeit.MouseDown
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y942" & ";" & 1 & vbCr)
+        SerialPort1.Write(ESC & "y942" & ";" & 1 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     Private Sub cmdTestDruckgeschwindigkeit_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestDruckgeschwindigkeit.MouseUp
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y942" & ";" & 0 & vbCr)
+        SerialPort1.Write(ESC & "y942" & ";" & 0 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     Private Sub cmdTestFoil_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestFoil.MouseDown
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y943" & ";" & 1 & vbCr)
+        SerialPort1.Write(ESC & "y943" & ";" & 1 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     Private Sub cmdTestFoil_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestFoil.MouseUp
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y943" & ";" & 0 & vbCr)
+        SerialPort1.Write(ESC & "y943" & ";" & 0 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
 
@@ -580,10 +580,10 @@ Partial Public Class Form1
         If noEvent Then
             Exit Sub
         End If
-        If SendCommand(Chr(27) & "y915" & ";" & numTestFoilSpeed.Value & vbCr, numTestFoilSpeed) = "" Then
+        If SendCommand(ESC & "y915" & ";" & numTestFoilSpeed.Value & vbCr, numTestFoilSpeed) = "" Then
             ' Assigning the read-back value raises this handler again only if the value differs
             ' from the one just written.
-            numTestFoilSpeed.Value = SendCommand(Chr(27) & "y915" & vbCr, numTestFoilSpeed)
+            numTestFoilSpeed.Value = SendCommand(ESC & "y915" & vbCr, numTestFoilSpeed)
             Speichern()
         End If
         cmdExit.Focus()
@@ -592,12 +592,12 @@ Partial Public Class Form1
 
     Private Sub cmdTestFeederFront_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestFeederFront.MouseDown
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y944" & ";" & 1 & vbCr)
+        SerialPort1.Write(ESC & "y944" & ";" & 1 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     Private Sub cmdTestFeederFront_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestFeederFront.MouseUp
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y944" & ";" & 0 & vbCr)
+        SerialPort1.Write(ESC & "y944" & ";" & 0 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     ''' <summary>
@@ -606,17 +606,17 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub cmdTestFeederBack_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestFeederBack.MouseDown
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y944" & ";" & 2 & vbCr)
+        SerialPort1.Write(ESC & "y944" & ";" & 2 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     Private Sub cmdTestFeederBack_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestFeederBack.MouseUp
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y944" & ";" & 0 & vbCr)
+        SerialPort1.Write(ESC & "y944" & ";" & 0 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     Private Sub cmdTestFeederHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestFeederHome.Click
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y944" & ";" & 3 & vbCr)
+        SerialPort1.Write(ESC & "y944" & ";" & 3 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     ''' <summary>
@@ -625,27 +625,27 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub cmdTestDruckwalze_MouseDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestDruckwalze.MouseDown
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y945" & ";" & 1 & vbCr)
+        SerialPort1.Write(ESC & "y945" & ";" & 1 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     Private Sub cmdTestDruckwalze_MouseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTestDruckwalze.MouseUp
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y945" & ";" & 0 & vbCr)
+        SerialPort1.Write(ESC & "y945" & ";" & 0 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     Private Sub cmdDruckwalzeOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDruckwalzeOpen.Click
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y945" & ";" & 2 & vbCr)
+        SerialPort1.Write(ESC & "y945" & ";" & 2 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     Private Sub cmdDruckwalzeClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDruckwalzeClose.Click
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y945" & ";" & 3 & vbCr)
+        SerialPort1.Write(ESC & "y945" & ";" & 3 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
     Private Sub cmdDruckwalze_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDruckwalze.Click
         SerialPort1.DiscardInBuffer()
-        SerialPort1.Write(Chr(27) & "y945" & ";" & 4 & vbCr)
+        SerialPort1.Write(ESC & "y945" & ";" & 4 & vbCr)
         SerialPort1.DiscardInBuffer()
     End Sub
 

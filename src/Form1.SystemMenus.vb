@@ -35,24 +35,24 @@ Partial Public Class Form1
         SetFieldColor(System.Drawing.Color.Black)
 
         '******* Initialwerte vom Lamicontrol
-        sStatusSetup = SendCommand(ChrW(27) & "y8s" & Chr(13), chkSetup)
+        sStatusSetup = SendCommand(ESC & "y8s" & cr, chkSetup)
         If (sStatusSetup = "+") Then chkSetup.Checked = True
-        sStatusMakro = SendCommand(ChrW(27) & "y8m" & Chr(13), chkMakro)
+        sStatusMakro = SendCommand(ESC & "y8m" & cr, chkMakro)
         If (sStatusMakro = "+") Then chkMakro.Checked = True
-        txtTypeBoard.Text = SendCommand(ChrW(27) & "y8a" & Chr(13), txtTypeBoard)
-        txtTypeDevice.Text = SendCommand(ChrW(27) & "y8b" & Chr(13), txtTypeDevice)
-        txtCtrPrint.Text = SendCommand(ChrW(27) & "y74" & Chr(13), txtCtrPrint)
-        txtAdrRDK1.Text = SendCommand(ChrW(27) & "y5a" & Chr(13), txtAdrRDK1)
+        txtTypeBoard.Text = SendCommand(ESC & "y8a" & cr, txtTypeBoard)
+        txtTypeDevice.Text = SendCommand(ESC & "y8b" & cr, txtTypeDevice)
+        txtCtrPrint.Text = SendCommand(ESC & "y74" & cr, txtCtrPrint)
+        txtAdrRDK1.Text = SendCommand(ESC & "y5a" & cr, txtAdrRDK1)
         ' The reply is converted implicitly to Decimal. A reply that is not numeric or not within
         ' the control's Minimum..Maximum is reported, and the field keeps its default.
         Try
-            numTagKennung.Value = SendCommand(ChrW(27) & "y52" & Chr(13), numTagKennung)
+            numTagKennung.Value = SendCommand(ESC & "y52" & cr, numTagKennung)
         Catch ex As Exception
             labMessage.ForeColor = Drawing.Color.Red
             labMessage.Text = "+++ one or more parameter not in valid area +++"
         End Try
-        cmbFehlertoleranz.Text = SendCommand(ChrW(27) & "y51" & Chr(13), cmbFehlertoleranz)
-        sTagLesen = SendCommand(ChrW(27) & "y5t" & Chr(13), chkTagLesen)
+        cmbFehlertoleranz.Text = SendCommand(ESC & "y51" & cr, cmbFehlertoleranz)
+        sTagLesen = SendCommand(ESC & "y5t" & cr, chkTagLesen)
         ' Only "1" and "0" change the box; any other reply keeps the default True from
         ' SetFieldDefault.
         If (sTagLesen = "1") Then
@@ -61,9 +61,9 @@ Partial Public Class Form1
             chkTagLesen.Checked = False
         End If
 
-        sPrintSpeed = SendCommand(ChrW(27) & "j" & Chr(13), cmbPrintSpeed)
-        sTransportSpeed = SendCommand(ChrW(27) & "h" & Chr(13), cmbTransportSpeed)
-        sStrobe = SendCommand(ChrW(27) & "y928" & Chr(13), labStrobe)
+        sPrintSpeed = SendCommand(ESC & "j" & cr, cmbPrintSpeed)
+        sTransportSpeed = SendCommand(ESC & "h" & cr, cmbTransportSpeed)
+        sStrobe = SendCommand(ESC & "y928" & cr, labStrobe)
 
         ' "?" means the device gives no value. The constants 50 and 100 are shown instead.
         If (sPrintSpeed = "?") Then sPrintSpeed = PRINT_SPEED
@@ -94,14 +94,14 @@ Partial Public Class Form1
         If Ergebnis = MsgBoxResult.Cancel Then Exit Sub
 
         UploadLineToLogfile("Macro: erased")
-        SendCommand(ChrW(27) & "y8m;c" & Chr(13), chkMakro)
+        SendCommand(ESC & "y8m;c" & cr, chkMakro)
 
         ' "!!" is sent after the erase and one CR-terminated line is awaited. The reconnect clicks
         ' run only if that line arrives; if ReadTo throws, they are skipped and the red message is
         ' shown.
-        SerialPort1.Write(ChrW(27) & "!!" & Chr(13))
+        SerialPort1.Write(ESC & "!!" & cr)
         Try
-            SerialPort1.ReadTo(Chr(13))
+            SerialPort1.ReadTo(cr)
 
             '******* Reconnect
             menuConnection.PerformClick()
@@ -123,11 +123,11 @@ Partial Public Class Form1
         If Ergebnis = MsgBoxResult.Cancel Then Exit Sub
 
         ' Same sequence as the macro reset, but for setup parameters, and no log line is written.
-        SendCommand(ChrW(27) & "y8s;c" & Chr(13), chkSetup)
+        SendCommand(ESC & "y8s;c" & cr, chkSetup)
 
-        SerialPort1.Write(ChrW(27) & "!!" & Chr(13))
+        SerialPort1.Write(ESC & "!!" & cr)
         Try
-            SerialPort1.ReadTo(Chr(13))
+            SerialPort1.ReadTo(cr)
 
             '******* Reconnect
             menuConnection.PerformClick()
@@ -151,10 +151,10 @@ Partial Public Class Form1
         ' Written straight to the port rather than through SendCommand, so no reply is awaited for
         ' the erase itself. The ReadTo below takes the first CR-terminated line that arrives after
         ' both commands.
-        SerialPort1.Write(ChrW(27) & "y8e;c" & Chr(13))
-        SerialPort1.Write(ChrW(27) & "!!" & Chr(13))
+        SerialPort1.Write(ESC & "y8e;c" & cr)
+        SerialPort1.Write(ESC & "!!" & cr)
         Try
-            SerialPort1.ReadTo(Chr(13))
+            SerialPort1.ReadTo(cr)
 
             '******* Reconnect
             menuConnection.PerformClick()
@@ -175,7 +175,7 @@ Partial Public Class Form1
         cmdInit.Text = "INIT"
         cmdInit.ForeColor = System.Drawing.Color.Blue
 
-        SerialPort1.Write(ChrW(27) & "S" & Chr(13))
+        SerialPort1.Write(ESC & "S" & cr)
         ' Fixed 1 s wait for the slow initialisation noted below.
         System.Threading.Thread.Sleep(1000)
 
@@ -187,10 +187,10 @@ Partial Public Class Form1
         Try
             ' This line is read only to take it out of the input buffer. Unlike Speichern, its
             ' content is not checked.
-            PseudoBuffer = SerialPort1.ReadTo(Chr(13))
-            SerialPort1.Write(ChrW(27) & "!!" & Chr(13))
+            PseudoBuffer = SerialPort1.ReadTo(cr)
+            SerialPort1.Write(ESC & "!!" & cr)
             Try
-                SerialPort1.ReadTo(Chr(13))
+                SerialPort1.ReadTo(cr)
 
                 '******* Reconnect
                 menuConnection.PerformClick()
@@ -219,9 +219,9 @@ Partial Public Class Form1
             ' stays blue.
             If txtTypeBoard.Text.Length <= 15 And txtTypeBoard.Text.Length >= 1 Then
                 txtTypeBoard.ForeColor = Drawing.Color.Black
-                sWert = SendCommand(ChrW(27) & "y8a" & Chr(13), txtTypeBoard)
+                sWert = SendCommand(ESC & "y8a" & cr, txtTypeBoard)
                 ' Write format is the query command, ";" and the new value.
-                SendCommand(ChrW(27) & "y8a;" & txtTypeBoard.Text & Chr(13), txtTypeBoard)
+                SendCommand(ESC & "y8a;" & txtTypeBoard.Text & cr, txtTypeBoard)
                 labMessage.ForeColor = Drawing.Color.Black
                 labMessage.Text = ""
                 cmdInit.Focus()
@@ -243,8 +243,8 @@ Partial Public Class Form1
         If e.KeyCode = Keys.Enter Then
             If txtTypeDevice.Text.Length <= 15 And txtTypeDevice.Text.Length >= 1 Then
                 txtTypeDevice.ForeColor = Drawing.Color.Black
-                sWert = SendCommand(ChrW(27) & "y8b" & Chr(13), txtTypeDevice)
-                SendCommand(ChrW(27) & "y8b;" & txtTypeDevice.Text & Chr(13), txtTypeDevice)
+                sWert = SendCommand(ESC & "y8b" & cr, txtTypeDevice)
+                SendCommand(ESC & "y8b;" & txtTypeDevice.Text & cr, txtTypeDevice)
                 labMessage.ForeColor = Drawing.Color.Black
                 labMessage.Text = ""
                 cmdInit.Focus()
@@ -266,8 +266,8 @@ Partial Public Class Form1
             ' holds.
             If txtCtrPrint.Text.Length <= 7 And txtCtrPrint.Text.Length >= 0 Then
                 txtCtrPrint.ForeColor = Drawing.Color.Black
-                sWert = SendCommand(ChrW(27) & "y74" & Chr(13), txtCtrPrint)
-                SendCommand(ChrW(27) & "y74;" & txtCtrPrint.Text & Chr(13), txtCtrPrint)
+                sWert = SendCommand(ESC & "y74" & cr, txtCtrPrint)
+                SendCommand(ESC & "y74;" & txtCtrPrint.Text & cr, txtCtrPrint)
                 labMessage.ForeColor = Drawing.Color.Black
                 labMessage.Text = ""
                 cmdInit.Focus()
@@ -286,14 +286,14 @@ Partial Public Class Form1
         Dim sWert As String
 
         If noEvent = True Then Exit Sub
-        sWert = SendCommand_1(ChrW(27) & "y52" & Chr(13))
+        sWert = SendCommand_1(ESC & "y52" & cr)
         ' An empty reply from the write counts as accepted. Only then is the device's own value
         ' read back and saved. noEvent is raised around the read-back so that setting Value does
         ' not re-enter this handler. Any non-empty reply skips the save.
-        If SendCommand(ChrW(27) & "y52;" & numTagKennung.Value & Chr(13), numTagKennung) = "" Then
+        If SendCommand(ESC & "y52;" & numTagKennung.Value & cr, numTagKennung) = "" Then
             noEvent = True
             Try
-                numTagKennung.Value = SendCommand(ChrW(27) & "y52" & Chr(13), numTagKennung)
+                numTagKennung.Value = SendCommand(ESC & "y52" & cr, numTagKennung)
             Catch ex As Exception
                 labMessage.ForeColor = Drawing.Color.Red
                 labMessage.Text = "+++ one or more parameter not in valid area +++"
@@ -311,9 +311,9 @@ Partial Public Class Form1
 
         ' Skips changes made by code while noEvent is set.
         If noEvent = True Then Exit Sub
-        sWert = SendCommand_1(ChrW(27) & "y51" & Chr(13))
+        sWert = SendCommand_1(ESC & "y51" & cr)
         ' Written without a read-back, unlike numTagKennung. Only an empty reply leads to a save.
-        If SendCommand(ChrW(27) & "y51;" & cmbFehlertoleranz.Text & Chr(13), cmbFehlertoleranz) = "" Then
+        If SendCommand(ESC & "y51;" & cmbFehlertoleranz.Text & cr, cmbFehlertoleranz) = "" Then
             Speichern()
         End If
         cmdExit.Focus()
@@ -324,16 +324,16 @@ Partial Public Class Form1
         ' Skips changes made by code while noEvent is set.
         If noEvent = True Then Exit Sub
         If chkTagLesen.Checked = True Then
-            SendCommand(ChrW(27) & "y5t;" & "1" & Chr(13), chkTagLesen)
+            SendCommand(ESC & "y5t;" & "1" & cr, chkTagLesen)
         Else
-            SendCommand(ChrW(27) & "y5t;" & "0" & Chr(13), chkTagLesen)
+            SendCommand(ESC & "y5t;" & "0" & cr, chkTagLesen)
         End If
         ' Speichern traps read errors itself, so only a failure of DiscardInBuffer or Write
         ' reaches this Catch. Tag reading is then forced back to "1" and the application restarts.
         Try
             Speichern()
         Catch ex As Exception
-            SendCommand(ChrW(27) & "y5t;" & "1" & Chr(13), chkTagLesen)
+            SendCommand(ESC & "y5t;" & "1" & cr, chkTagLesen)
             System.Windows.Forms.Application.Restart()
         End Try
     End Sub
@@ -344,8 +344,8 @@ Partial Public Class Form1
 
         ' Speed commands take the value directly after the letter, without ";". After an accepted
         ' write the strobe is re-read and doubled as in menuSystem_Click.
-        If SendCommand(ChrW(27) & "j" & cmbPrintSpeed.Text & Chr(13), cmbPrintSpeed) = "" Then
-            sStrobe = SendCommand(ChrW(27) & "y928" & Chr(13), labStrobe)
+        If SendCommand(ESC & "j" & cmbPrintSpeed.Text & cr, cmbPrintSpeed) = "" Then
+            sStrobe = SendCommand(ESC & "y928" & cr, labStrobe)
             Try
                 labStrobe.Text = sStrobe * 2
             Catch ex As Exception
@@ -361,7 +361,7 @@ Partial Public Class Form1
         If noEvent = True Then Exit Sub
 
         ' Same rule as print speed: an empty reply means accepted and triggers the save.
-        If SendCommand(ChrW(27) & "h" & cmbTransportSpeed.Text & Chr(13), cmbTransportSpeed) = "" Then
+        If SendCommand(ESC & "h" & cmbTransportSpeed.Text & cr, cmbTransportSpeed) = "" Then
             Speichern()
         End If
         cmdExit.Focus()
@@ -540,9 +540,9 @@ Partial Public Class Form1
             ' Stale input is dropped first so that ReadTo returns the answer to this "S", not an
             ' older line.
             .DiscardInBuffer()
-            .Write(ChrW(27) & "S" & Chr(13))
+            .Write(ESC & "S" & cr)
             Try
-                PseudoBuffer = .ReadTo(Chr(13))
+                PseudoBuffer = .ReadTo(cr)
                 If PseudoBuffer(0) <> "+" Then
                     labMessage.ForeColor = Drawing.Color.Red
                     labMessage.Text = "+++ response is missing +++"

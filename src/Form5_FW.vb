@@ -23,7 +23,7 @@ Public Class Form5_FW
         cmdDownload.Enabled = False
         cmdExit.Enabled = True
         ProgressBar1.Visible = False
-        Form1.txtConInfo.Text = SendCommand(Chr(27) & "!v" & vbCr, Form1.txtConInfo)
+        Form1.txtConInfo.Text = SendCommand(ESC & "!v" & vbCr, Form1.txtConInfo)
 
         If Form1._SLIDE_VERSION Then
             ' Check new version on server
