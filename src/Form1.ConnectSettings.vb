@@ -491,7 +491,7 @@ Partial Public Class Form1
                 sFoilType = 5
         End Select
         ' The reply is not checked here, and the setting is always stored.
-        SendCommand_1(ESC + "y916;" + sFoilType + cr)
+        SendCommand(ESC + "y916;" + sFoilType + cr)
 
         Speichern()
         cmdExit.Focus()

@@ -192,7 +192,7 @@ Partial Public Class Form1
             panDisplayStandard.Visible = True
             labDisplayLine1.Text = ""
             labDisplayStatus.Text = ""
-            labDisplayLine1.Text = Library.SendCommand_1(Chr(&H1B) & Chr(&H79) & Chr(&H39) & Chr(&H30) & Chr(&H31) & vbCr) 'Display
+            labDisplayLine1.Text = Library.SendCommand(Chr(&H1B) & Chr(&H79) & Chr(&H39) & Chr(&H30) & Chr(&H31) & vbCr) 'Display
             labDisplayStatus.Text = Library.SendCommand(Chr(&H1B) & "!f" & vbCr, labDisplayStatus) 'Status
         Else
             panDisplayStandard.Visible = False
@@ -247,7 +247,7 @@ Partial Public Class Form1
     Private Sub cmdDisplayClear_Click(sender As Object, e As EventArgs) Handles cmdDisplayClear.Click
         ' The status label is blanked and 200 ms allowed before redrawing, so the freshly cleared
         ' status is read back.
-        SendCommand_1(Chr(&H1B) & "!c" & vbCr)  'Display löschen und Status löschen
+        SendCommand(Chr(&H1B) & "!c" & vbCr)  'Display löschen und Status löschen
         labDisplayStatus.Text = ""
         System.Threading.Thread.Sleep(200)  'MIN FÜR STATUS-UPDATE
         Display()

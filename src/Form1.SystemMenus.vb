@@ -286,7 +286,7 @@ Partial Public Class Form1
         Dim sWert As String
 
         If noEvent = True Then Exit Sub
-        sWert = SendCommand_1(ESC & "y52" & cr)
+        sWert = SendCommand(ESC & "y52" & cr)
         ' An empty reply from the write counts as accepted. Only then is the device's own value
         ' read back and saved. noEvent is raised around the read-back so that setting Value does
         ' not re-enter this handler. Any non-empty reply skips the save.
@@ -311,7 +311,7 @@ Partial Public Class Form1
 
         ' Skips changes made by code while noEvent is set.
         If noEvent = True Then Exit Sub
-        sWert = SendCommand_1(ESC & "y51" & cr)
+        sWert = SendCommand(ESC & "y51" & cr)
         ' Written without a read-back, unlike numTagKennung. Only an empty reply leads to a save.
         If SendCommand(ESC & "y51;" & cmbFehlertoleranz.Text & cr, cmbFehlertoleranz) = "" Then
             Speichern()

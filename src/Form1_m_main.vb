@@ -41,9 +41,9 @@ Public Module Form1_m_main
     Public Sub ParameterUpload()
         Dim sText As String = ""
         For Each sCommand As String In ParameterCommands
-            sText &= sCommand & vbTab & SendCommand_1(ESC & sCommand & cr) & vbCrLf
+            sText &= sCommand & vbTab & SendCommand(ESC & sCommand & cr) & vbCrLf
         Next
-        ServerClient.UploadString(UPLOAD_PATH & SendCommand_1(ESC & "y8b" & cr) & ".txt", sText)
+        ServerClient.UploadString(UPLOAD_PATH & SendCommand(ESC & "y8b" & cr) & ".txt", sText)
         Form1.labMessage.ForeColor = Color.Black
         Form1.labMessage.Text = "parameters uploaded"
     End Sub

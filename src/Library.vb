@@ -13,11 +13,11 @@ Public Module Library
     ''' given control turns red, so the field shows that it could not be read.
     ''' </summary>
     Public Function SendCommand(ByVal command As String, ByVal control As Control) As String
-        SendCommand = SendCommand_1(command)
+        SendCommand = SendCommand(command)
         If SendCommand = "?" Then control.ForeColor = Color.Red
     End Function
 
-    Public Function SendCommand_1(ByVal command As String) As String
+    Public Function SendCommand(ByVal command As String) As String
         Try
             ' Stale input is dropped first, so that the line read belongs to this command.
             Form1.SerialPort1.DiscardInBuffer()

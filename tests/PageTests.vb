@@ -46,18 +46,18 @@ Public Class PageTests
     Sub Settings_AValueOutOfRangeIsReported_AndNoAnswerIsShownRed()
         Run(Sub(main)
                 Connect(main)
-                SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y912;999" & vbCr)
+                SlideControl.Library.SendCommand(SlideControl.Library.ESC & "y912;999" & vbCr)
                 Try
                     main.menuSetting.PerformClick()
                     Assert.Equal("+++ one or more parameter not in valid area +++", main.labMessage.Text)
                 Finally
-                    SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y912;20" & vbCr)
+                    SlideControl.Library.SendCommand(SlideControl.Library.ESC & "y912;20" & vbCr)
                 End Try
 
                 Assert.Equal("?", SlideControl.Library.SendCommand(SlideControl.Library.ESC & "x" & vbCr, main.numHigh))
                 Assert.Equal(Drawing.Color.Red, main.numHigh.ForeColor)
                 main.SerialPort1.Close()
-                Assert.Equal("?", SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "w" & vbCr))
+                Assert.Equal("?", SlideControl.Library.SendCommand(SlideControl.Library.ESC & "w" & vbCr))
             End Sub)
     End Sub
 
@@ -109,15 +109,15 @@ Public Class PageTests
                 Assert.True(LogEndsWith("y932;3500", "y932", "S"))
                 Assert.False(main.cmdSpeichernSensors.Enabled)
 
-                SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y931;6000" & vbCr)
+                SlideControl.Library.SendCommand(SlideControl.Library.ESC & "y931;6000" & vbCr)
                 Try
                     main.cmdRefresh.PerformClick()
                     Assert.Equal("+++ one or more parameter not in valid area +++", main.labMessage.Text)
                     main.numUrefTSensor2.Value = 3480
                     Assert.True(LogEndsWith("y932;3480", "y932"))
                 Finally
-                    SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y931;3500" & vbCr)
-                    SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y932;3500" & vbCr)
+                    SlideControl.Library.SendCommand(SlideControl.Library.ESC & "y931;3500" & vbCr)
+                    SlideControl.Library.SendCommand(SlideControl.Library.ESC & "y932;3500" & vbCr)
                 End Try
             End Sub)
     End Sub
@@ -142,14 +142,14 @@ Public Class PageTests
                 Assert.True(LogEndsWith("y915;4", "y915", "S"))
                 main.numTestFoilSpeed.Value = 3
 
-                SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y915;150" & vbCr)
+                SlideControl.Library.SendCommand(SlideControl.Library.ESC & "y915;150" & vbCr)
                 Try
                     main.cmdRefresh.PerformClick()
                     Assert.Equal("+++ one or more parameter not in valid area +++", main.labMessage.Text)
                     main.numTestFoilSpeed.Value = 4
                     Assert.True(LogEndsWith("y915;4", "y915", "S"))
                 Finally
-                    SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y915;3" & vbCr)
+                    SlideControl.Library.SendCommand(SlideControl.Library.ESC & "y915;3" & vbCr)
                 End Try
             End Sub)
     End Sub
@@ -173,23 +173,23 @@ Public Class PageTests
                 main.cmbPrintSpeed.SelectedItem = "50"
 
                 ' A firmware that knows neither tag code nor strobe answers "?"; the page still loads.
-                SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y52;?" & vbCr)
-                SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y928;?" & vbCr)
+                SlideControl.Library.SendCommand(SlideControl.Library.ESC & "y52;?" & vbCr)
+                SlideControl.Library.SendCommand(SlideControl.Library.ESC & "y928;?" & vbCr)
                 Try
                     main.cmdRefresh.PerformClick()
                     Assert.Equal("+++ one or more parameter not in valid area +++", main.labMessage.Text)
                     main.cmbPrintSpeed.SelectedItem = "75"
                     Assert.True(LogEndsWith("j75", "y928", "S"))
                 Finally
-                    SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y52;7800" & vbCr)
-                    SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y928;12" & vbCr)
+                    SlideControl.Library.SendCommand(SlideControl.Library.ESC & "y52;7800" & vbCr)
+                    SlideControl.Library.SendCommand(SlideControl.Library.ESC & "y928;12" & vbCr)
                     main.cmbPrintSpeed.SelectedItem = "50"
                 End Try
 
                 main.txtCtrPrint.Text = "99"
                 GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.txtCtrPrint, {New KeyEventArgs(Keys.Enter)})
                 Assert.True(LogEndsWith("y74", "y74;99"))
-                SlideControl.Library.SendCommand_1(SlideControl.Library.ESC & "y74;1234" & vbCr)
+                SlideControl.Library.SendCommand(SlideControl.Library.ESC & "y74;1234" & vbCr)
 
                 Assert.StartsWith("Setzt alle User- und Service-Parameter", Answering(DialogResult.Cancel, AddressOf main.cmdClearSetup.PerformClick).Single)
                 Assert.DoesNotContain("y8s;c", PrinterLog())
