@@ -147,11 +147,11 @@ Partial Public Class Form1
             Dim ftpRequestFW As System.Net.WebClient = New System.Net.WebClient
             ftpRequestFW.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
             Dim sFWavail As String
-            Dim SteamDataFW As StreamReader
+            Dim StreamDataFW As StreamReader
             Dim tempData As String
-            SteamDataFW = New StreamReader(ftpRequestFW.OpenRead(uriStringFW))
-            tempData = SteamDataFW.ReadToEnd()
-            SteamDataFW.Close()
+            StreamDataFW = New StreamReader(ftpRequestFW.OpenRead(uriStringFW))
+            tempData = StreamDataFW.ReadToEnd()
+            StreamDataFW.Close()
             ' Only the first 18 characters are compared. Mid returns fewer if the file is shorter.
             ' Any difference, not only a newer name, shows the message.
             sFWavail = Mid(tempData, 1, 18)
@@ -176,15 +176,15 @@ Partial Public Class Form1
                 Dim ftpRequestFW As System.Net.WebClient
                 Dim sFWavail As String
                 Dim tempData As String
-                Dim SteamDataFW As StreamReader
+                Dim StreamDataFW As StreamReader
 
                 uriStringFW = "ftp://updates.example/winControl/SlideControl/SLIDE/VersionNew.txt"
 
                 ftpRequestFW = New System.Net.WebClient
                 ftpRequestFW.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
-                SteamDataFW = New StreamReader(ftpRequestFW.OpenRead(uriStringFW))
-                tempData = SteamDataFW.ReadToEnd()
-                SteamDataFW.Close()
+                StreamDataFW = New StreamReader(ftpRequestFW.OpenRead(uriStringFW))
+                tempData = StreamDataFW.ReadToEnd()
+                StreamDataFW.Close()
                 ' The first 15 characters are compared with the version text the device returned.
                 ' Any mismatch shows "new version available", even when the device is newer.
                 sFWavail = Mid(tempData, 1, 15)
@@ -569,7 +569,7 @@ Partial Public Class Form1
     ''' noEvent is False here, so each assignment raises its handler and every default is sent and
     ''' stored one by one. Language and test mode are left as they are.
     ''' </summary>
-    Private Sub cmdDefPrintKey_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefSettings.Click
+    Private Sub cmdDefSettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDefSettings.Click
         cmbDensity.Text = DENSITY
         numWidth.Value = BREITE
         numHigh.Value = HIGH

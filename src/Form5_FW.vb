@@ -33,15 +33,15 @@ Public Class Form5_FW
             sVersions = "ftp://updates.example/winControl/SlideControl/SLIDE/Versionen.txt"
             sVersionNew = "ftp://updates.example/winControl/SlideControl/SLIDE/VersionNew.txt"
             Try
-                Dim strWebInfo As WebClient = New WebClient
+                Dim client As WebClient = New WebClient
                 Dim userCredential As System.Net.ICredentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
-                strWebInfo.Credentials = userCredential
-                Dim myStream As New StreamReader(strWebInfo.OpenRead(sVersions), System.Text.Encoding.Default)
+                client.Credentials = userCredential
+                Dim myStream As New StreamReader(client.OpenRead(sVersions), System.Text.Encoding.Default)
                 ' Read the contents into a string variable
                 sVersion = myStream.ReadToEnd
                 myStream.Close()
                 txtVersion.Text = sVersion.Replace(vbLf, Environment.NewLine)
-                Dim myStream1 As New StreamReader(strWebInfo.OpenRead(sVersionNew))
+                Dim myStream1 As New StreamReader(client.OpenRead(sVersionNew))
                 ' Read the contents into a string variable
                 sVersion = myStream1.ReadToEnd
                 myStream1.Close()
@@ -71,7 +71,7 @@ Public Class Form5_FW
 
     Private Sub cmdDownload_Click(sender As Object, e As EventArgs) Handles cmdDownload.Click
         Dim sPath As String = "ftp://updates.example/"
-        Dim strWebInfo As WebClient = New WebClient
+        Dim client As WebClient = New WebClient
         Dim userCredential As System.Net.ICredentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
 
         txtStatus.ForeColor = Color.Black
@@ -83,9 +83,9 @@ Public Class Form5_FW
         End If
 
         If FolderBrowserDialog1.ShowDialog = DialogResult.OK Then
-            strWebInfo.Credentials = userCredential
+            client.Credentials = userCredential
             Try
-                strWebInfo.DownloadFile(sPath & sNewFilename & ".hex", FolderBrowserDialog1.SelectedPath & "\" & sNewFilename & ".hex")
+                client.DownloadFile(sPath & sNewFilename & ".hex", FolderBrowserDialog1.SelectedPath & "\" & sNewFilename & ".hex")
                 MessageBox.Show("Download successfully", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex As Exception
                 MessageBox.Show("+++ No access to server +++", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -98,7 +98,7 @@ Public Class Form5_FW
     End Sub
     Private Sub cmdJumpToBL_Click(sender As Object, e As EventArgs) Handles cmdJumpToBL.Click
         Dim sPath As String = "ftp://updates.example/"
-        Dim strWebInfo As WebClient = New WebClient
+        Dim client As WebClient = New WebClient
         Dim userCredential As System.Net.ICredentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
         Dim sUserPath As String = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
         Dim sPathDL As String = sUserPath.Replace("Favorites", "Downloads")
@@ -114,9 +114,9 @@ Public Class Form5_FW
             sPath = "ftp://updates.example/winControl/SlideControl/SLIDE/"
         End If
 
-        strWebInfo.Credentials = userCredential
+        client.Credentials = userCredential
         Try
-            strWebInfo.DownloadFile(sPath & sNewFilename & ".hex", sPathDL & "\" & sNewFilename & ".hex")
+            client.DownloadFile(sPath & sNewFilename & ".hex", sPathDL & "\" & sNewFilename & ".hex")
             If MessageBox.Show("        Download successfully!" & vbNewLine & vbNewLine &
                                   "        Starting firmware update?" & vbNewLine & vbNewLine & "+++ only with USB-Connection +++", "Info",
                                   MessageBoxButtons.YesNo, MessageBoxIcon.Information) = DialogResult.Yes Then
@@ -159,7 +159,7 @@ Public Class Form5_FW
         Dim lines() As String
         Dim LineCount As Integer
         Dim temp As String
-        Dim XOFF_Flag As Boolean = False
+        Dim boXonFlag As Boolean = False
 
         temp = ""
         txtStatus.ForeColor = Color.Black
@@ -198,12 +198,12 @@ Public Class Form5_FW
             Select Case WaitNextChar()
 
                 Case XON
-                    XOFF_Flag = True
+                    boXonFlag = True
                     SendLineToBootloader(lines(i).ToString)
                     Exit Select
 
                 Case XOFF
-                    XOFF_Flag = False
+                    boXonFlag = False
                     Exit Select
 
                 Case LINE_COMPLETE_CHAR
@@ -211,7 +211,7 @@ Public Class Form5_FW
                     LineCount -= 1
                     If i < ProgressBar1.Maximum Then ProgressBar1.Value = i
                     Application.DoEvents()
-                    If XOFF_Flag Then
+                    If boXonFlag Then
                         SendLineToBootloader(lines(i).ToString)
                     End If
                     Exit Select
