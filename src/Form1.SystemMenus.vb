@@ -209,8 +209,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub txtTypeBoard_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtTypeBoard.KeyDown
-        Dim sWert As String
-
         labMessage.ForeColor = Drawing.Color.Blue
         labMessage.Text = "Eingabe mit ENTER abschliessen"
 
@@ -219,7 +217,7 @@ Partial Public Class Form1
             ' stays blue.
             If txtTypeBoard.Text.Length <= 15 And txtTypeBoard.Text.Length >= 1 Then
                 txtTypeBoard.ForeColor = Drawing.Color.Black
-                sWert = SendCommand(ESC & "y8a" & cr, txtTypeBoard)
+                SendCommand(ESC & "y8a" & cr, txtTypeBoard)
                 ' Write format is the query command, ";" and the new value.
                 SendCommand(ESC & "y8a;" & txtTypeBoard.Text & cr, txtTypeBoard)
                 labMessage.ForeColor = Drawing.Color.Black
@@ -235,15 +233,13 @@ Partial Public Class Form1
     End Sub
 
     Private Sub txtTypeDevice_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtTypeDevice.KeyDown
-        Dim sWert As String
-
         labMessage.ForeColor = Drawing.Color.Blue
         labMessage.Text = "Eingabe mit ENTER ablschiessen"
 
         If e.KeyCode = Keys.Enter Then
             If txtTypeDevice.Text.Length <= 15 And txtTypeDevice.Text.Length >= 1 Then
                 txtTypeDevice.ForeColor = Drawing.Color.Black
-                sWert = SendCommand(ESC & "y8b" & cr, txtTypeDevice)
+                SendCommand(ESC & "y8b" & cr, txtTypeDevice)
                 SendCommand(ESC & "y8b;" & txtTypeDevice.Text & cr, txtTypeDevice)
                 labMessage.ForeColor = Drawing.Color.Black
                 labMessage.Text = ""
@@ -256,8 +252,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub txtCtrPrint_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtCtrPrint.KeyDown
-        Dim sWert As String
-
         labMessage.ForeColor = Drawing.Color.Blue
         labMessage.Text = "Eingabe mit ENTER abschliessen"
 
@@ -266,7 +260,7 @@ Partial Public Class Form1
             ' holds.
             If txtCtrPrint.Text.Length <= 7 And txtCtrPrint.Text.Length >= 0 Then
                 txtCtrPrint.ForeColor = Drawing.Color.Black
-                sWert = SendCommand(ESC & "y74" & cr, txtCtrPrint)
+                SendCommand(ESC & "y74" & cr, txtCtrPrint)
                 SendCommand(ESC & "y74;" & txtCtrPrint.Text & cr, txtCtrPrint)
                 labMessage.ForeColor = Drawing.Color.Black
                 labMessage.Text = ""
@@ -283,10 +277,8 @@ Partial Public Class Form1
     '* Setup-Menü
     '*************************************************************************
     Private Sub numTagKennung_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numTagKennung.ValueChanged
-        Dim sWert As String
-
         If noEvent = True Then Exit Sub
-        sWert = SendCommand(ESC & "y52" & cr)
+        SendCommand(ESC & "y52" & cr)
         ' An empty reply from the write counts as accepted. Only then is the device's own value
         ' read back and saved. noEvent is raised around the read-back so that setting Value does
         ' not re-enter this handler. Any non-empty reply skips the save.
@@ -307,11 +299,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub cmbFehlertoleranz_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbFehlertoleranz.SelectedIndexChanged
-        Dim sWert As String
-
         ' Skips changes made by code while noEvent is set.
         If noEvent = True Then Exit Sub
-        sWert = SendCommand(ESC & "y51" & cr)
+        SendCommand(ESC & "y51" & cr)
         ' Written without a read-back, unlike numTagKennung. Only an empty reply leads to a save.
         If SendCommand(ESC & "y51;" & cmbFehlertoleranz.Text & cr, cmbFehlertoleranz) = "" Then
             Speichern()
@@ -566,7 +556,7 @@ Partial Public Class Form1
         Form4_BL.Show()
     End Sub
 
-    Private Sub FirmwareUpdateToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs) Handles FirmwareUpdateToolStripMenuItem.Click
+    Private Sub FirmwareUpdateToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles FirmwareUpdateToolStripMenuItem.Click
         labMessage.Text = ""
         labVersionsCheckFW.Text = ""        'Statustext Update-Check FW
         labVersionsCheckSC.Text = ""        'Statustext Update-Check SC
@@ -602,10 +592,6 @@ Partial Public Class Form1
         End Try
     End Sub
     Private Sub ManualShielPrinterToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ManualSlidePrinterToolStripMenuItem.Click
-        Dim Downloader As New System.Net.WebClient
-        Downloader.Credentials = New System.Net.NetworkCredential("<ftp-user>", "<ftp-password>")
-        Dim MyDocumentsPath As String = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
-
         labMessage.Text = ""
         Try
             My.Computer.Network.Ping("www.printer-vendor.example")
