@@ -145,13 +145,13 @@ Public Class Form4_BL
 
         ' The loop ends only through one of the four terminal replies below. Any other byte is
         ' ignored. A silent device ends it after one read timeout.
-        Do Until (1 = 0)
+        Do
             Select Case (WaitNextChar())
                 Case XON
                     'Sendefreigabe
                     boXonFlag = True
                     'Zeile senden
-                    SendLineToBootloader(FileArray(LineZaehler).ToString)
+                    SendLineToBootloader(FileArray(LineZaehler))
                 Case XOFF
                     'Pause / Warten
                     boXonFlag = False
@@ -170,7 +170,7 @@ Public Class Form4_BL
                     Application.DoEvents()
                     If boXonFlag = True Then
                         'Zeile senden
-                        SendLineToBootloader(FileArray(LineZaehler).ToString)
+                        SendLineToBootloader(FileArray(LineZaehler))
                     End If
                     'Sonderzeichen
                 Case CS_ERROR_CHAR
@@ -211,13 +211,13 @@ Public Class Form4_BL
         Loop
     End Sub
 
-    Public Function SendToBootloader(ByVal [Message] As String,
-                                     ByVal [ReadToChar] As Char) As String
+    Public Function SendToBootloader(ByVal Message As String,
+                                     ByVal ReadToChar As Char) As String
         Dim strResponse As String
         Form1.SerialPort1.DiscardInBuffer()
-        Form1.SerialPort1.Write([Message])
+        Form1.SerialPort1.Write(Message)
         Try
-            strResponse = Form1.SerialPort1.ReadTo([ReadToChar])
+            strResponse = Form1.SerialPort1.ReadTo(ReadToChar)
         Catch ex As Exception
             ' A failed or timed-out read becomes "-", so a literal "-" reply reads the same as no
             ' reply.
@@ -226,11 +226,11 @@ Public Class Form4_BL
         SendToBootloader = strResponse
     End Function
 
-    Public Function SendLineToBootloader(ByVal [Message] As String) As String
+    Public Function SendLineToBootloader(ByVal Message As String) As String
         ' Any byte the device sent but this side has not yet read is dropped before the line goes
         ' out.
         Form1.SerialPort1.DiscardInBuffer()
-        Form1.SerialPort1.Write([Message])
+        Form1.SerialPort1.Write(Message)
         ' Always returns "0".
         SendLineToBootloader = "0"
     End Function
