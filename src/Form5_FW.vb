@@ -34,8 +34,7 @@ Public Class Form5_FW
             sVersionNew = "ftp://updates.example/winControl/SlideControl/SLIDE/VersionNew.txt"
             Try
                 Dim client As WebClient = New WebClient
-                Dim userCredential As System.Net.ICredentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
-                client.Credentials = userCredential
+                client.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
                 Dim myStream As New StreamReader(client.OpenRead(sVersions), System.Text.Encoding.Default)
                 ' Read the contents into a string variable
                 sVersion = myStream.ReadToEnd
@@ -72,7 +71,6 @@ Public Class Form5_FW
     Private Sub cmdDownload_Click(sender As Object, e As EventArgs) Handles cmdDownload.Click
         Dim sPath As String = "ftp://updates.example/"
         Dim client As WebClient = New WebClient
-        Dim userCredential As System.Net.ICredentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
 
         txtStatus.ForeColor = Color.Black
         txtStatus.Text = ""
@@ -83,7 +81,7 @@ Public Class Form5_FW
         End If
 
         If FolderBrowserDialog1.ShowDialog = DialogResult.OK Then
-            client.Credentials = userCredential
+            client.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
             Try
                 client.DownloadFile(sPath & sNewFilename & ".hex", FolderBrowserDialog1.SelectedPath & "\" & sNewFilename & ".hex")
                 MessageBox.Show("Download successfully", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -99,7 +97,6 @@ Public Class Form5_FW
     Private Sub cmdJumpToBL_Click(sender As Object, e As EventArgs) Handles cmdJumpToBL.Click
         Dim sPath As String = "ftp://updates.example/"
         Dim client As WebClient = New WebClient
-        Dim userCredential As System.Net.ICredentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
         Dim sUserPath As String = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
         Dim sPathDL As String = sUserPath.Replace("Favorites", "Downloads")
 
@@ -114,7 +111,7 @@ Public Class Form5_FW
             sPath = "ftp://updates.example/winControl/SlideControl/SLIDE/"
         End If
 
-        client.Credentials = userCredential
+        client.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
         Try
             client.DownloadFile(sPath & sNewFilename & ".hex", sPathDL & "\" & sNewFilename & ".hex")
             If MessageBox.Show("        Download successfully!" & vbNewLine & vbNewLine &
@@ -173,13 +170,13 @@ Public Class Form5_FW
         If temp = "-" Then
             txtStatus.ForeColor = Color.Red
             txtStatus.Text = "No response from target bootloader"
-            GoTo PrgExit
+            Exit Sub
         End If
 
         If temp(0) <> "V" Then
             txtStatus.ForeColor = Color.Red
             txtStatus.Text = " Version number is missing"
-            GoTo PrgExit
+            Exit Sub
         End If
 
         Me.Text = "AVR Bootloader " & temp
@@ -199,12 +196,10 @@ Public Class Form5_FW
 
                 Case XON
                     boXonFlag = True
-                    SendLineToBootloader(lines(i).ToString)
-                    Exit Select
+                    SendLineToBootloader(lines(i))
 
                 Case XOFF
                     boXonFlag = False
-                    Exit Select
 
                 Case LINE_COMPLETE_CHAR
                     i += 1
@@ -212,9 +207,8 @@ Public Class Form5_FW
                     If i < ProgressBar1.Maximum Then ProgressBar1.Value = i
                     Application.DoEvents()
                     If boXonFlag Then
-                        SendLineToBootloader(lines(i).ToString)
+                        SendLineToBootloader(lines(i))
                     End If
-                    Exit Select
 
                 Case CS_ERROR_CHAR
                     txtStatus.ForeColor = Color.Red
@@ -244,8 +238,6 @@ Public Class Form5_FW
             End Select
         Loop
 
-PrgExit:
-
     End Sub
 
     Function SendToBootloader(ByVal Message As String, ByVal ReadToChar As Char) As String
@@ -268,8 +260,7 @@ PrgExit:
 
     Public Function WaitNextChar() As Byte
         Try
-            Dim b As Byte = (Form1.SerialPort1.ReadByte)
-            Return b
+            Return Form1.SerialPort1.ReadByte
         Catch ex As Exception
             Return TIMEOUT_CHAR
         End Try
