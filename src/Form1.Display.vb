@@ -1,8 +1,6 @@
 Imports System.IO.Ports
 Imports SlideControl.Library
-Imports SlideControl.My.Resources
 Imports SlideControl.Form1_m_main
-Imports System.Timers
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
