@@ -143,20 +143,20 @@ Partial Public Class Form1
             ' Ping throws when the host is unreachable, and the empty Catch skips the check, so
             ' connecting still works offline.
             My.Computer.Network.Ping("www.updates.example")
-            Dim uriStringFW As String = "ftp://updates.example/winControl/SlideControl/VersionNew.txt"
-            Dim ftpRequestFW As System.Net.WebClient = New System.Net.WebClient
-            ftpRequestFW.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
-            Dim sFWavail As String
-            Dim StreamDataFW As StreamReader
+            Dim uriStringSC As String = "ftp://updates.example/winControl/SlideControl/VersionNew.txt"
+            Dim ftpRequestSC As System.Net.WebClient = New System.Net.WebClient
+            ftpRequestSC.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
+            Dim sSCavail As String
+            Dim StreamDataSC As StreamReader
             Dim tempData As String
-            StreamDataFW = New StreamReader(ftpRequestFW.OpenRead(uriStringFW))
-            tempData = StreamDataFW.ReadToEnd()
-            StreamDataFW.Close()
+            StreamDataSC = New StreamReader(ftpRequestSC.OpenRead(uriStringSC))
+            tempData = StreamDataSC.ReadToEnd()
+            StreamDataSC.Close()
             ' Only the first 18 characters are compared. Mid returns fewer if the file is shorter.
             ' Any difference, not only a newer name, shows the message.
-            sFWavail = Mid(tempData, 1, 18)
+            sSCavail = Mid(tempData, 1, 18)
 
-            If sFWavail <> Form6_SC.sActFilename Then
+            If sSCavail <> Form6_SC.sActFilename Then
                 labVersionsCheckSC.ForeColor = Drawing.Color.Red
                 labVersionsCheckSC.Text = "new SlideControl application available!"
             Else
