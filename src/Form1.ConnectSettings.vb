@@ -144,8 +144,7 @@ Partial Public Class Form1
             ' connecting still works offline.
             My.Computer.Network.Ping("www.updates.example")
             Dim uriStringSC As String = "ftp://updates.example/winControl/SlideControl/VersionNew.txt"
-            Dim ftpRequestSC As System.Net.WebClient = New System.Net.WebClient
-            ftpRequestSC.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
+            Dim ftpRequestSC As System.Net.WebClient = ServerClient()
             Dim sSCavail As String
             Dim StreamDataSC As StreamReader
             Dim tempData As String
@@ -180,8 +179,7 @@ Partial Public Class Form1
 
                 uriStringFW = "ftp://updates.example/winControl/SlideControl/SLIDE/VersionNew.txt"
 
-                ftpRequestFW = New System.Net.WebClient
-                ftpRequestFW.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
+                ftpRequestFW = ServerClient()
                 StreamDataFW = New StreamReader(ftpRequestFW.OpenRead(uriStringFW))
                 tempData = StreamDataFW.ReadToEnd()
                 StreamDataFW.Close()

@@ -33,8 +33,7 @@ Public Class Form5_FW
             sVersions = "ftp://updates.example/winControl/SlideControl/SLIDE/Versionen.txt"
             sVersionNew = "ftp://updates.example/winControl/SlideControl/SLIDE/VersionNew.txt"
             Try
-                Dim client As WebClient = New WebClient
-                client.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
+                Dim client As WebClient = ServerClient()
                 Dim myStream As New StreamReader(client.OpenRead(sVersions), System.Text.Encoding.Default)
                 ' Read the contents into a string variable
                 sVersion = myStream.ReadToEnd
@@ -70,7 +69,7 @@ Public Class Form5_FW
 
     Private Sub cmdDownload_Click(sender As Object, e As EventArgs) Handles cmdDownload.Click
         Dim sPath As String = "ftp://updates.example/"
-        Dim client As WebClient = New WebClient
+        Dim client As WebClient = ServerClient()
 
         txtStatus.ForeColor = Color.Black
         txtStatus.Text = ""
@@ -81,7 +80,6 @@ Public Class Form5_FW
         End If
 
         If FolderBrowserDialog1.ShowDialog = DialogResult.OK Then
-            client.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
             Try
                 client.DownloadFile(sPath & sNewFilename & ".hex", FolderBrowserDialog1.SelectedPath & "\" & sNewFilename & ".hex")
                 MessageBox.Show("Download successfully", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -96,7 +94,7 @@ Public Class Form5_FW
     End Sub
     Private Sub cmdJumpToBL_Click(sender As Object, e As EventArgs) Handles cmdJumpToBL.Click
         Dim sPath As String = "ftp://updates.example/"
-        Dim client As WebClient = New WebClient
+        Dim client As WebClient = ServerClient()
         Dim sUserPath As String = Environment.GetFolderPath(Environment.SpecialFolder.Favorites)
         Dim sPathDL As String = sUserPath.Replace("Favorites", "Downloads")
 
@@ -111,7 +109,6 @@ Public Class Form5_FW
             sPath = "ftp://updates.example/winControl/SlideControl/SLIDE/"
         End If
 
-        client.Credentials = New System.Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
         Try
             client.DownloadFile(sPath & sNewFilename & ".hex", sPathDL & "\" & sNewFilename & ".hex")
             If MessageBox.Show("        Download successfully!" & vbNewLine & vbNewLine &
